@@ -1,0 +1,56 @@
+Partial Class FrmAnalisi
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents ToolStrip2 As ToolStrip
+    Friend WithEvents TSsave As ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
+    Friend WithEvents TSclose As ToolStripButton
+    Friend WithEvents ToolStrip4 As ToolStrip
+    Friend WithEvents Label18 As Label
+    Friend WithEvents ImageList1 As ImageList
+    Friend WithEvents PicNeve As PictureBox
+    Friend WithEvents PicVento As PictureBox
+    Friend WithEvents TabPage1 As TabPage
+    Friend WithEvents MyTextG2 As MyText
+    Friend WithEvents MyText13 As MyText
+    Friend WithEvents MyText12 As MyText
+    Friend WithEvents MyText11 As MyText
+    Friend WithEvents MyText10 As MyText
+    Friend WithEvents MyText9 As MyText
+    Friend WithEvents MyText8 As MyText
+    Friend WithEvents MyText7 As MyText
+    Friend WithEvents MyText6 As MyText
+    Friend WithEvents MyText5 As MyText
+    Friend WithEvents MyText4 As MyText
+    Friend WithEvents MyText3 As MyText
+    Friend WithEvents MyText2 As MyText
+    Friend WithEvents MyText1 As MyText
+    Friend WithEvents ComboBox1 As ComboBox
+    Friend WithEvents Label19 As Label
+    Friend WithEvents CheckBox13 As CheckBox
+    Friend WithEvents CheckBox12 As CheckBox
+    Friend WithEvents CheckBox11 As CheckBox
+    Friend WithEvents CheckBox10 As CheckBox
+    Friend WithEvents CheckBox9 As CheckBox
+    Friend WithEvents CheckBox8 As CheckBox
+    Friend WithEvents CheckBox7 As CheckBox
+    Friend WithEvents CheckBox6 As CheckBox
+    Friend WithEvents CheckBox5 As CheckBox
+    Friend WithEvents CheckBox4 As CheckBox
+    Friend WithEvents CheckBox3 As CheckBox
+    Friend WithEvents CheckBox2 As CheckBox
+    Friend WithEvents CheckBox1 As CheckBox
+    Friend WithEvents Label8 As Label
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label20 As Label
+    Friend WithEvents TxtPNS1 As TextBox
+    Friend WithEvents TxtPNS3 As TextBox
+    Friend WithEvents TxtPNS2 As TextBox
+    Friend WithEvents MyTextQ1 As MyText
+    Friend WithEvents MyText18 As MyText
+    Friend WithEvents MyText17 As MyText
+    Friend WithEvents MyText16 As MyText
+    Friend WithEvents MyText15 As MyText
+    Friend WithEvents MyText14 As MyText
+End Class
