@@ -10,6 +10,42 @@ Imports System.Data.OleDb
 Partial Public Class FrmBalcAcc
     Inherits Form
 
+    ''' <summary>
+    ''' Stampa dei Particolari: "scala 1:n" in TxtScalaDis, Scala = 1000/n mm per metro.
+    ''' </summary>
+    Public Sub StampaPartic()
+        Scala = LeggiScala(TxtScalaDis, "Particolari")
+        If Scala = 0 Then Exit Sub
+        My.Settings.ScalaStampaPartic = TxtScalaDis.Text
+        My.Settings.Save()
+        Filestampa = New SIM_MSD11.clsModStampa
+        StampaSezioneX()
+        StampaSezioneY()
+    End Sub
+
+    ''' <summary>
+    ''' Stampa dei Diagrammi: ascisse 1:n, M e T con 1 cm = n kNm / kN, tutte come 1000/n.
+    ''' </summary>
+    Public Sub StampaDiagrammi()
+        ScalaX = LeggiScala(TxtScalaX, "Diagrammi")
+        ScalaM = LeggiScala(TxtScalaM, "Diagrammi")
+        ScalaT = LeggiScala(TxtScalaT, "Diagrammi")
+        If ScalaX = 0 Or ScalaM = 0 Or ScalaT = 0 Then Exit Sub
+        My.Settings.ScalaX = TxtScalaX.Text
+        My.Settings.ScalaM = TxtScalaM.Text
+        My.Settings.ScalaT = TxtScalaT.Text
+        My.Settings.Save()
+        Filestampa = New SIM_MSD11.clsModStampa
+        StampaDiagrammaM()
+    End Sub
+
+    Private Function LeggiScala(Txt As TextBox, Titolo As String) As Single
+        If IsNumeric(Txt.Text) AndAlso CSng(Txt.Text) > 0 Then Return 1000 / CSng(Txt.Text)
+        MsgBox("Impossibile Procedere" & vbNewLine & vbNewLine & "Inserire la scala con formato numerico corretto", MsgBoxStyle.Critical, "Stampa " & Titolo)
+        Txt.Focus()
+        Return 0
+    End Function
+
     Public Sub StampaSezioneX()
 
         ' Drawing origin in drawing units. Every element below is placed as Xorig/Yorig plus a

@@ -75,30 +75,6 @@ Partial Public Class FrmBalcAcc
 
     End Sub
 
-    ''' <summary>
-    ''' Walks the whole control tree recursively and reformats each MyText that has decimals.
-    ''' </summary>
-    Public Sub ImpostadecimaliText(ctr As Control)
-        Try
-            For Each ctrl As Control In ctr.Controls
-
-                ' Exact type match, so controls derived from MyText are not reformatted.
-                If ctrl.GetType Is GetType(MyText) Then
-                    Dim myT As MyText = ctrl
-                    If myT.Ndecimali > 0 Then myT.aggValnDec()
-                End If
-                If ctrl.HasChildren Then
-                    ImpostadecimaliText(ctrl)
-                End If
-
-            Next ctrl
-        Catch
-            ' Shows the name of the container whose walk failed. Its remaining children are
-            ' skipped.
-            MsgBox(ctr.Name)
-        End Try
-    End Sub
-
     Public Sub RiempiTextDaAnalisiCarichi()
         MyTextG1.Testo = FormatNumber(G1, MyTextG1.Ndecimali)
         MyTextG2.Testo = FormatNumber(G2, MyTextG2.Ndecimali)

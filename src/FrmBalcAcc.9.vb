@@ -248,8 +248,8 @@ Partial Public Class FrmBalcAcc
 
                 ' Each drawing goes through the clipboard so that Paste can embed it. This
                 ' replaces whatever the clipboard held.
-                Windows.Clipboard.Clear()
-                Windows.Clipboard.SetData(System.Windows.DataFormats.Bitmap, PicTmp.Image)
+                Clipboard.Clear()
+                Clipboard.SetData(DataFormats.Bitmap, PicTmp.Image)
                 FrmRel.RichTextBox1.SelectionAlignment = HorizontalAlignment.Center
                 FrmRel.RichTextBox1.Paste()
                 FrmRel.RichTextBox1.AppendText(vbCrLf)
@@ -264,8 +264,8 @@ Partial Public Class FrmBalcAcc
                 PicTmp.Image = bmp_out
                 Img.Dispose()
 
-                Windows.Clipboard.Clear()
-                Windows.Clipboard.SetData(System.Windows.DataFormats.Bitmap, PicTmp.Image)
+                Clipboard.Clear()
+                Clipboard.SetData(DataFormats.Bitmap, PicTmp.Image)
                 FrmRel.RichTextBox1.SelectionAlignment = HorizontalAlignment.Center
                 FrmRel.RichTextBox1.Paste()
                 FrmRel.RichTextBox1.AppendText(vbCrLf)
@@ -292,8 +292,8 @@ Partial Public Class FrmBalcAcc
                 PicTmp.Image = bmp_out
                 Img.Dispose()
 
-                Windows.Clipboard.Clear()
-                Windows.Clipboard.SetData(System.Windows.DataFormats.Bitmap, PicTmp.Image)
+                Clipboard.Clear()
+                Clipboard.SetData(DataFormats.Bitmap, PicTmp.Image)
                 FrmRel.RichTextBox1.SelectionAlignment = HorizontalAlignment.Center
                 FrmRel.RichTextBox1.Paste()
                 FrmRel.RichTextBox1.AppendText(vbCrLf)

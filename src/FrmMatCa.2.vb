@@ -255,12 +255,12 @@ Partial Public Class FrmMatCa
 
         Return ok
     End Function
-    Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles TextBox1.TextChanged
         TSsave.Visible = True
     End Sub
 
 
-    Private Sub TextBox2_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox2_TextChanged(sender As Object, e As EventArgs) Handles TextBox2.TextChanged
         CalcolaNferMax()
     End Sub
     ''' <summary>
@@ -291,7 +291,7 @@ Partial Public Class FrmMatCa
         TSsave.Visible = True
 
     End Sub
-    Private Sub TextBox3_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox3_TextChanged(sender As Object, e As EventArgs) Handles TextBox3.TextChanged
         TSsave.Visible = True
 
     End Sub
@@ -313,7 +313,7 @@ Partial Public Class FrmMatCa
     ''' Cover affects the maximum bar count, so a cover change reuses the diameter handler to
     ''' recompute it.
     ''' </summary>
-    Private Sub MyText20_TestoChanged(sender As Object, e As EventArgs)
+    Private Sub MyText20_TestoChanged(sender As Object, e As EventArgs) Handles MyText20.TestoChanged
         'Coprif
         TextBox2_TextChanged(sender, e)
     End Sub
@@ -328,7 +328,7 @@ Partial Public Class FrmMatCa
         TSsave.Visible = True
     End Sub
 
-    Private Sub FrmMatCa_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub FrmMatCa_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If TSsave.Visible Then
             Beep()
             Dim risp As String = MsgBox("Attenzione!" & vbCrLf &
@@ -348,11 +348,11 @@ Partial Public Class FrmMatCa
         End If
     End Sub
 
-    Private Sub MyText14_Load(sender As Object, e As EventArgs)
+    Private Sub MyText14_Load(sender As Object, e As EventArgs) Handles MyText14.Load
 
     End Sub
 
-    Private Sub FrmMatCa_Load(sender As Object, e As EventArgs)
+    Private Sub FrmMatCa_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
     End Sub
 End Class

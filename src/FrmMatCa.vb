@@ -46,7 +46,7 @@ Partial Public Class FrmMatCa
 
 #Region "CalcestruzzoB"
 
-    Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
         ' A text with no matching case leaves MyText1 and Label41 as they were.
         Select Case ComboBox1.Text
             Case "C8/10"
@@ -110,36 +110,36 @@ Partial Public Class FrmMatCa
     ''' MyText5 → MyText6 and MyText9, MyText6 → MyText7 and MyText8, MyText7 → MyText13. Each step
     ''' reads the two-decimal text of the field before it, so rounding carries down the chain.
     ''' </summary>
-    Private Sub MyText1_TestoChanged(sender As Object, e As EventArgs)
+    Private Sub MyText1_TestoChanged(sender As Object, e As EventArgs) Handles MyText1.TestoChanged
         AggiornaFck()
         TSsave.Visible = True
     End Sub
-    Private Sub MyText2_TestoChanged(sender As Object, e As EventArgs)
+    Private Sub MyText2_TestoChanged(sender As Object, e As EventArgs) Handles MyText2.TestoChanged
         AggiornaFcm()
         AggiornaFcd()
         AggiornaFctd()
         TSsave.Visible = True
     End Sub
-    Private Sub MyText3_TestoChanged(sender As Object, e As EventArgs)
+    Private Sub MyText3_TestoChanged(sender As Object, e As EventArgs) Handles MyText3.TestoChanged
         AggiornaFcd()
         AggiornaFctd()
         TSsave.Visible = True
     End Sub
-    Private Sub MyText4_TestoChanged(sender As Object, e As EventArgs)
+    Private Sub MyText4_TestoChanged(sender As Object, e As EventArgs) Handles MyText4.TestoChanged
         AggiornaFcd()
         TSsave.Visible = True
     End Sub
-    Private Sub MyText5_TestoChanged(sender As Object, e As EventArgs)
+    Private Sub MyText5_TestoChanged(sender As Object, e As EventArgs) Handles MyText5.TestoChanged
         AggiornaFctm()
         AggiornaEc()
         TSsave.Visible = True
     End Sub
-    Private Sub MyText6_TestoChanged(sender As Object, e As EventArgs)
+    Private Sub MyText6_TestoChanged(sender As Object, e As EventArgs) Handles MyText6.TestoChanged
         AggiornaFctk05()
         AggiornaFctk95()
         TSsave.Visible = True
     End Sub
-    Private Sub MyText7_TestoChanged(sender As Object, e As EventArgs)
+    Private Sub MyText7_TestoChanged(sender As Object, e As EventArgs) Handles MyText7.TestoChanged
         AggiornaFctd()
         TSsave.Visible = True
     End Sub
@@ -222,17 +222,17 @@ Partial Public Class FrmMatCa
         ' For a mean of 2,56 this gives 1,3 × 2,56 = 3,33.
         MyText8.Testo = Format(1.3 * fctm, "0.00")
     End Sub
-    Private Sub TSclose_Click(sender As Object, e As EventArgs)
+    Private Sub TSclose_Click(sender As Object, e As EventArgs) Handles TSclose.Click
         Close()
     End Sub
 #End Region
 #Region "ArmaturaB"
-    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged
         ' The panel's fields are editable only while CheckBox1 is checked.
         Panel1.Enabled = CheckBox1.Checked
         TSsave.Visible = True
     End Sub
-    Private Sub ComboBox2_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBox2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox2.SelectedIndexChanged
         Select Case ComboBox2.Text
             ' Both grades get the same values. Any other text leaves the four fields unchanged.
             Case "B450A", "B450C"
@@ -244,19 +244,19 @@ Partial Public Class FrmMatCa
         TSsave.Visible = True
         MyText14.Focus()
     End Sub
-    Private Sub MyText14_TestoChanged(sender As Object, e As EventArgs)
+    Private Sub MyText14_TestoChanged(sender As Object, e As EventArgs) Handles MyText14.TestoChanged
         AggiornaFyd()
         TSsave.Visible = True
     End Sub
-    Private Sub MyText15_TestoChanged(sender As Object, e As EventArgs)
+    Private Sub MyText15_TestoChanged(sender As Object, e As EventArgs) Handles MyText15.TestoChanged
         AggiornaFyd()
         TSsave.Visible = True
     End Sub
-    Private Sub MyText16_TestoChanged(sender As Object, e As EventArgs)
+    Private Sub MyText16_TestoChanged(sender As Object, e As EventArgs) Handles MyText16.TestoChanged
         AggiornaEpsyd()
         TSsave.Visible = True
     End Sub
-    Private Sub MyText19_TestoChanged(sender As Object, e As EventArgs)
+    Private Sub MyText19_TestoChanged(sender As Object, e As EventArgs) Handles MyText19.TestoChanged
         AggiornaEpsyd()
         TSsave.Visible = True
     End Sub
@@ -281,15 +281,15 @@ Partial Public Class FrmMatCa
             MyText17.Testo = "0,00"
         End If
     End Sub
-    Private Sub TextBox1_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub TextBox1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox1.KeyPress
         ' Replacing the key with Chr(0) stops both '.' and ',' from being typed, so these boxes
         ' take no decimal separator.
         If e.KeyChar = "." Or e.KeyChar = "," Then e.KeyChar = Chr(0)
     End Sub
-    Private Sub TextBox2_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub TextBox2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox2.KeyPress
         If e.KeyChar = "." Or e.KeyChar = "," Then e.KeyChar = Chr(0)
     End Sub
-    Private Sub TextBox3_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub TextBox3_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox3.KeyPress
         If e.KeyChar = "." Or e.KeyChar = "," Then e.KeyChar = Chr(0)
     End Sub
     Private Sub TextBox5_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox5.KeyPress
@@ -305,7 +305,7 @@ Partial Public Class FrmMatCa
         If e.KeyChar = "." Or e.KeyChar = "," Then e.KeyChar = Chr(0)
     End Sub
 #End Region
-    Private Sub TSsave_Click(sender As Object, e As EventArgs)
+    Private Sub TSsave_Click(sender As Object, e As EventArgs) Handles TSsave.Click
         ' SaveMat runs before Close, so if it throws, the form stays open.
         SaveMat()
         Close()

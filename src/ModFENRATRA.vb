@@ -299,6 +299,30 @@ Module ModFENRATRA
     End Sub
 
     ''' <summary>
+    ''' Walks the whole control tree recursively and reformats each MyText that has decimals.
+    ''' </summary>
+    Public Sub ImpostadecimaliText(ctr As Control)
+        Try
+            For Each ctrl As Control In ctr.Controls
+
+                ' Exact type match, so controls derived from MyText are not reformatted.
+                If ctrl.GetType Is GetType(MyText) Then
+                    Dim myT As MyText = ctrl
+                    If myT.Ndecimali > 0 Then myT.aggValnDec()
+                End If
+                If ctrl.HasChildren Then
+                    ImpostadecimaliText(ctrl)
+                End If
+
+            Next ctrl
+        Catch
+            ' Shows the name of the container whose walk failed. Its remaining children are
+            ' skipped.
+            MsgBox(ctr.Name)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Default values for FrmAnalisi, written with a comma as the decimal separator. MyText38 to
     ''' MyText56 repeat the values of MyText19 to MyText37, and MyText10 to MyText18 are not
     ''' touched.
