@@ -694,7 +694,7 @@ Partial Public Class FrmBalcAcc
         MdiFrmAvvio.ListBoxProgAttivi.Items.Remove(NomeFileBalcAcc)
         ' The list height is the item count plus three rows. For example, 2 projects left gives 5
         ' item heights.
-        MdiFrmAvvio.ListBoxProgAttivi.Height = (MdiFrmAvvio.ListBoxProgAttivi.Items.Count + 3) * MdiFrmAvvio.ListBoxProgAttivi.GetItemHeight(0)
+        MdiFrmAvvio.ListBoxProgAttivi.Height = (MdiFrmAvvio.ListBoxProgAttivi.Items.Count + 3) * MdiFrmAvvio.ListBoxProgAttivi.ItemHeight
         MdiFrmAvvio.ImpostaMenu()
     End Sub
 

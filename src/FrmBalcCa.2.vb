@@ -283,7 +283,7 @@ Partial Public Class FrmBalcCA
         MdiFrmAvvio.ListBoxProgAttivi.Items.Remove(NomeFileBalcCa)
         ' The list is sized to its items plus three spare rows, e.g. 2 projects with 16-pixel rows
         ' give (2 + 3) * 16 = 80 pixels.
-        MdiFrmAvvio.ListBoxProgAttivi.Height = (MdiFrmAvvio.ListBoxProgAttivi.Items.Count + 3) * MdiFrmAvvio.ListBoxProgAttivi.GetItemHeight(0)
+        MdiFrmAvvio.ListBoxProgAttivi.Height = (MdiFrmAvvio.ListBoxProgAttivi.Items.Count + 3) * MdiFrmAvvio.ListBoxProgAttivi.ItemHeight
         MdiFrmAvvio.ImpostaMenu()
     End Sub
 

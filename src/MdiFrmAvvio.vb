@@ -9,6 +9,7 @@ Public Class MdiFrmAvvio
         If My.Settings.ProgTipo = "" Then
             My.Settings.ProgTipo = DirFileProg + "ProgTipo.fenratra"
             My.Settings.Save()
+            NomeDefaultFileProgetto = My.Settings.ProgTipo
         End If
         ControllaAggiornamenti(False)
         ImpostaMenu()
@@ -216,7 +217,7 @@ click:
                         End If
                     Next
                     Try
-                        FrmAcc = FrmBalcAcc
+                        FrmAcc = New FrmBalcAcc
                         FrmAcc.NomeFileBalcAcc = NewFile
                         If File.Exists(NewFile) Then
                             File.Delete(NewFile)
@@ -266,6 +267,10 @@ click:
 
     Private Sub ToolStripDropDownButton1_Click(sender As Object, e As EventArgs) Handles Impostazioni.Click
         Impostazioni.ShowDropDown()
+    End Sub
+
+    Private Sub MenuSalva_Click(sender As Object, e As EventArgs) Handles MenuSalva.Click
+        SalvaProgetto()
     End Sub
 
     Private Sub MenuSalvaConNome_Click(sender As Object, e As EventArgs) Handles MenuSalvaConNome.Click

@@ -205,6 +205,8 @@ Module ModFENRATRA
     ''' </summary>
     Public Sub CaricaFrmBalcAcc()
         With FrmAcc
+            ' Mono accepts the MDI parent only before the window is shown.
+            .MdiParent = MdiFrmAvvio
             .Left += 20 * (ntFrmAcc + ntFrmCA)
             .Top = 0.16 * MdiFrmAvvio.Height + 30 * (ntFrmAcc + ntFrmCA)
             .Show()
@@ -232,6 +234,8 @@ Module ModFENRATRA
     ''' </summary>
     Public Sub CaricaFrmBalcCA()
         With FrmCA
+            ' Mono accepts the MDI parent only before the window is shown.
+            .MdiParent = MdiFrmAvvio
             .Left += 20 * (ntFrmAcc + ntFrmCA)
             .Top = 0.16 * MdiFrmAvvio.Height + 30 * (ntFrmAcc + ntFrmCA)
             .Show()

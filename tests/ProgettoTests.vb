@@ -1,0 +1,57 @@
+Imports FENRATRA._2024.ModFENRATRA
+
+Public Class ProgettoTests
+
+    <Fact>
+    Public Sub ProgettoAcciaioModificatoSalvatoERiapertoConservaIValori()
+        UI(Sub()
+            Avvia()
+            Dim f As String = NuovoFile("bcsa")
+            Assert.True(ApriFileRecente(f))
+            FrmAcc.Activate()
+            FrmAcc.MyText1.Testo = "1,50"
+            FrmAcc.MyText2.Testo = "50"
+            Assert.True(FrmAcc.TSsave.Visible)
+            FrmAcc.TSsave.PerformClick()
+            Assert.False(FrmAcc.TSsave.Visible)
+            FrmAcc.Close()
+            Assert.DoesNotContain(f, Moduli.MdiFrmAvvio.ListBoxProgAttivi.Items.Cast(Of String))
+
+            Assert.True(ApriFileRecente(f))
+            Assert.Equal(1.5F, FrmAcc.Lprof)
+            Assert.Equal("1,50", FrmAcc.MyText1.Testo)
+            Assert.Equal(50.0F, FrmAcc.intProf)
+            FrmAcc.Close()
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ApriFileMancanteODiAltroTipoFallisce()
+        UI(Sub()
+            Avvia()
+            Dim esito As Boolean = True
+            Dim msg As List(Of String) = ConDialoghi(Sub() esito = ApriFileRecente("/tmp/non_esiste.bcsa"))
+            Assert.False(esito)
+            Assert.Contains("Il file selezionato non esiste.", msg.Single())
+            msg = ConDialoghi(Sub() esito = ApriFileRecente("/tmp/progetto.txt"))
+            Assert.False(esito)
+            Assert.Contains("Formato File/Progetto non riconosciuto", msg.Single())
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FileRecentiSenzaDoppioniEConScorrimento()
+        UI(Sub()
+            With Global.FENRATRA._2024.My.MySettings.Default
+                .FileRecenti1 = "" : .FileRecenti2 = "" : .FileRecenti3 = "" : .FileRecenti4 = "" : .FileRecenti5 = ""
+                For Each n As String In {"a", "b", "a", "c", "d", "e"}
+                    ScriviFileRecenti(n)
+                Next
+                Assert.Equal({"a", "b", "c", "d", "e"}, {.FileRecenti1, .FileRecenti2, .FileRecenti3, .FileRecenti4, .FileRecenti5})
+                ScriviFileRecenti("f")
+                Assert.Equal({"b", "c", "d", "e", "f"}, {.FileRecenti1, .FileRecenti2, .FileRecenti3, .FileRecenti4, .FileRecenti5})
+            End With
+           End Sub)
+    End Sub
+
+End Class
