@@ -4,6 +4,10 @@ Public Class FrmProfili
 
     Private Sub FrmProfili_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.ProfiliTableAdapter.Fill(Me.SezioniSimDataSet.Profili)
+        ' Under Mono the grid opens a new row on the still empty list: it is dropped and the first
+        ' profile becomes the current one.
+        ProfiliBindingSource.CancelEdit()
+        ProfiliBindingSource.MoveFirst()
         ProfiliDataGridView.Dock = DockStyle.Fill
         'Imposto le Width delle Colonne
         ProfiliDataGridView.Columns(0).Width = 50

@@ -54,10 +54,21 @@ Namespace SezioniSimDataSetTableAdapters
         End Function
 
         Public Overridable Function Fill(ByVal dataTable As DataTable) As Integer
-            If (Me.ClearBeforeFill = True) Then
+            If (Me.ClearBeforeFill = True) AndAlso dataTable.Rows.Count > 0 Then
                 dataTable.Clear()
             End If
-            Return Me.Adapter.Fill(dataTable)
+            'Le righe lette si aggiungono una per volta, così chi è legato alla tabella le vede
+            Dim letti As New DataTable
+            Dim n As Integer = Me.Adapter.Fill(letti)
+            For Each riga As DataRow In letti.Rows
+                Dim nuova As DataRow = dataTable.NewRow()
+                For Each col As DataColumn In letti.Columns
+                    nuova(col.ColumnName) = riga(col)
+                Next
+                dataTable.Rows.Add(nuova)
+            Next
+            dataTable.AcceptChanges()
+            Return n
         End Function
 
         Public Overridable Function Update(ByVal dataTable As DataTable) As Integer

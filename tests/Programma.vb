@@ -20,6 +20,11 @@ Module Programma
             filo.IsBackground = True
             filo.Start()
             pronto.WaitOne()
+            'A fine test il ciclo dei messaggi si chiude prima che il dominio venga scaricato
+            AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
+                                                                 Ponte.Invoke(Sub() Application.ExitThread())
+                                                                 filo.Join(5000)
+                                                             End Sub
         End If
         Dim errore As Exception = Nothing
         Ponte.Invoke(Sub()

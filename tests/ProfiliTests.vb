@@ -1,0 +1,56 @@
+Imports FENRATRA._2024.ModFENRATRA
+Imports FENRATRA._2024.SezioniSimDataSetTableAdapters
+
+Public Class ProfiliTests
+
+    <Fact>
+    Public Sub IlProfiloSceltoRiempieIlProgettoInAcciaio()
+        UI(Sub()
+               Avvia()
+               Dim f As String = NuovoFile("bcsa")
+               ApriFileRecente(f)
+               FrmAcc.Activate()
+               ConDialoghi(Sub() FrmAcc.TSprofili.PerformClick(),
+                           Sub(d)
+                               Dim Frm As FrmProfili = d
+                               Assert.Equal(42, Frm.ProfiliDataGridView.Rows.Count)
+                               Frm.ProfiliBindingSource.Position = Frm.ProfiliBindingSource.Find("Sigla", "IPE 160")
+                               Frm.Seleziona.PerformClick()
+                           End Sub)
+               Assert.Equal("IPE 160", FrmAcc.SiglaProf)
+               Assert.Equal(160.0F, FrmAcc.Hprof)
+               Assert.Equal(108.7F, FrmAcc.Wy)
+               Assert.Equal(15.77F, FrmAcc.pspProf)
+               FrmAcc.SaveProg()
+               FrmAcc.Close()
+               ApriFileRecente(f)
+               Assert.Equal("IPE 160", FrmAcc.MyText23.Testo)
+               FrmAcc.Close()
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub IlCatalogoSiLeggeESiAggiorna()
+        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "fenratra_" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(IO.Path.Combine(dir, "Settings"))
+        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Settings", "SezioniSim.db"), IO.Path.Combine(dir, "Settings", "SezioniSim.db"))
+        AppDomain.CurrentDomain.SetData("DataDirectory", dir)
+        Try
+            Dim ds As New SezioniSimDataSet
+            Dim ta As New TableAdapterManager With {.ProfiliTableAdapter = New ProfiliTableAdapter}
+            Assert.Equal(42, ta.ProfiliTableAdapter.Fill(ds.Profili))
+            Dim riga As SezioniSimDataSet.ProfiliRow = ds.Profili.Single(Function(r) r.Sigla = "HE 200 A")
+            Assert.Equal(190.0, riga.Altezza)
+            riga.Massa = 42.5
+            ds.Profili.AddProfiliRow(99, "IPE", "IPE 999", 999, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1)
+            Assert.Equal(2, ta.UpdateAll(ds))
+
+            Dim letto As New SezioniSimDataSet
+            Assert.Equal(43, New ProfiliTableAdapter().Fill(letto.Profili))
+            Assert.Equal(42.5, letto.Profili.Single(Function(r) r.Sigla = "HE 200 A").Massa)
+        Finally
+            AppDomain.CurrentDomain.SetData("DataDirectory", Nothing)
+        End Try
+    End Sub
+
+End Class
