@@ -13,8 +13,8 @@ Partial Public Class FrmBalcAcc
         Dim VCamp As Integer
 
         ' VCamp must equal the highest NCampi the checks below can reach. That is 20 without the
-        ' slab, with SiglaProf tested twice, and 23 with the three slab checks. Adding or removing
-        ' a check means changing both numbers, or the node never reaches "Completi".
+        ' slab and 23 with the three slab checks. Adding or removing a check means changing both
+        ' numbers, or the node never reaches "Completi".
         If presTav = False Then
             VCamp = 20
         Else
@@ -33,7 +33,7 @@ Partial Public Class FrmBalcAcc
             If pSpCls > 0 Then NCampi = NCampi + 1
         End If
         'controllo i campi Materiali
-        If SiglaProf <> "" Then NCampi = NCampi + 1
+        If Mat <> "" Then NCampi = NCampi + 1
         If fyk > 0 Then NCampi = NCampi + 1
         If ftk > 0 Then NCampi = NCampi + 1
         If Model > 0 Then NCampi = NCampi + 1

@@ -436,7 +436,7 @@ Public Class FrmCoefSic
     End Sub
 
 
-    Private Sub TxtWlim_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub TxtWlim_TextChanged(sender As System.Object, e As System.EventArgs) Handles TxtWlimFreq.TextChanged, TxtWlimQuasiP.TextChanged
         If FrmCoefSicAccAttivo Then TSsave.Visible = True
     End Sub
 
@@ -444,7 +444,7 @@ Public Class FrmCoefSic
 
     End Sub
 
-    Private Sub TxtWlim_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TxtWlim_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TxtWlimFreq.KeyPress, TxtWlimQuasiP.KeyPress
         If e.KeyChar = "." Then
             e.KeyChar = ","
         End If

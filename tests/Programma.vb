@@ -56,20 +56,30 @@ Module Programma
         Return f
     End Function
 
-    'Esegue azione; ogni finestra modale che si apre riceve la risposta successiva (se mancano, si chiude).
-    'Restituisce titolo e testo di ciascuna, nell'ordine.
+    'Esegue azione; ogni finestra modale che vi si apre riceve la risposta successiva (se mancano, si
+    'chiude; dopo un errore si chiudono tutte). Restituisce titolo e testo di ciascuna, nell'ordine.
     Public Function ConDialoghi(azione As Action, ParamArray risposte() As Action(Of Form)) As List(Of String)
         Dim coda As New Queue(Of Action(Of Form))(risposte)
         Dim testi As New List(Of String)
-        Dim visti As New HashSet(Of Form)
+        Dim visti As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form))
+        Dim errore As Exception = Nothing
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
+                               t.Stop()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.Modal AndAlso f.Visible AndAlso visti.Add(f) Then
+                                   If Not (f.Modal AndAlso f.Visible) Then Continue For
+                                   If visti.Add(f) Then
                                        testi.Add(f.Text & "|" & TestoDi(f))
-                                       If coda.Count > 0 Then coda.Dequeue()(f) Else f.Close()
+                                       Try
+                                           If errore Is Nothing AndAlso coda.Count > 0 Then coda.Dequeue()(f) Else Chiudi(f)
+                                       Catch ex As Exception
+                                           errore = ex
+                                       End Try
+                                   ElseIf errore IsNot Nothing Then
+                                       Chiudi(f)
                                    End If
                                Next
+                               t.Start()
                            End Sub
         t.Start()
         Try
@@ -78,7 +88,35 @@ Module Programma
         Finally
             t.Dispose()
         End Try
+        If errore IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(errore).Throw()
         Return testi
+    End Function
+
+    Private Sub Chiudi(f As Form)
+        If f.GetType.Name = "MessageBoxForm" Then f.DialogResult = DialogResult.No Else f.Close()
+    End Sub
+
+    'Clic del mouse su un controllo che non ha PerformClick
+    Public Sub Clicca(c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    'Nuovo progetto in acciaio aperto come fa il programma: luce (1,50 m), interasse 50 cm, S 275 e il profilo
+    Public Function ProgettoAcciaio(profilo As String, Optional luce As String = "1,50") As String
+        Dim f As String = NuovoFile("bcsa")
+        Global.FENRATRA._2024.ModFENRATRA.ApriFileRecente(f)
+        Dim Frm As FrmBalcAcc = Global.FENRATRA._2024.ModFENRATRA.FrmAcc
+        Frm.Activate()
+        Frm.MyText1.Testo = luce
+        Frm.MyText2.Testo = "50"
+        Frm.ComboBox1.SelectedItem = "S 275"
+        ConDialoghi(Sub() Frm.TSprofili.PerformClick(),
+                    Sub(d)
+                        Dim p As FrmProfili = d
+                        p.ProfiliBindingSource.Position = p.ProfiliBindingSource.Find("Sigla", profilo)
+                        p.Seleziona.PerformClick()
+                    End Sub)
+        Return f
     End Function
 
     'Risposta a un messaggio: il pulsante scelto
