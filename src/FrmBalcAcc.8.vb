@@ -39,22 +39,26 @@ Partial Public Class FrmBalcAcc
             Dim texture As New TextureBrush(imageOriginal)
         Else
             Dim texture As New TextureBrush(auxPic.Image)
-            My.Settings.FrmDisplay_Cordolo = False
-            My.Settings.FrmDisplay_CampituraCordolo = "Nessuna"
-            My.Settings.FrmDisplay_ImmagineCordolo = ""
+            If My.Settings.FrmDisplay_CampituraCordolo = "Immagine" Then
+                My.Settings.FrmDisplay_Cordolo = False
+                My.Settings.FrmDisplay_CampituraCordolo = "Nessuna"
+                My.Settings.FrmDisplay_ImmagineCordolo = ""
+            End If
         End If
 
         Dim textureT As TextureBrush
-        ' When the image file is missing, the setting is reset to "Nessuna" and the brush falls
-        ' back to the picture's own image. The Select below then only outlines the shape.
+        ' When the image file is missing, the brush falls back to the picture's own image and an
+        ' image fill is reset to "Nessuna". The Select below then only outlines the shape.
         If System.IO.File.Exists(DirFileProg + My.Settings.FrmDisplay_ImmagineTrave) Then
             Dim immIn As String = DirFileProg + My.Settings.FrmDisplay_ImmagineTrave
             Dim imageOriginal As System.Drawing.Image = System.Drawing.Image.FromFile(immIn)
             textureT = New TextureBrush(imageOriginal)
         Else
             textureT = New TextureBrush(auxPic.Image)
-            My.Settings.FrmDisplay_CampituraTrave = "Nessuna"
-            My.Settings.FrmDisplay_ImmagineTrave = ""
+            If My.Settings.FrmDisplay_CampituraTrave = "Immagine" Then
+                My.Settings.FrmDisplay_CampituraTrave = "Nessuna"
+                My.Settings.FrmDisplay_ImmagineTrave = ""
+            End If
         End If
 
         Dim textureTav As TextureBrush
@@ -64,8 +68,10 @@ Partial Public Class FrmBalcAcc
             textureTav = New TextureBrush(imageOriginal)
         Else
             textureTav = New TextureBrush(auxPic.Image)
-            My.Settings.FrmDisplay_ImmagineTavelloni = ""
-            My.Settings.FrmDisplay_CampituraTavelloni = "Nessuna"
+            If My.Settings.FrmDisplay_CampituraTavelloni = "Immagine" Then
+                My.Settings.FrmDisplay_ImmagineTavelloni = ""
+                My.Settings.FrmDisplay_CampituraTavelloni = "Nessuna"
+            End If
         End If
 
         Dim textureClsR As TextureBrush
@@ -75,8 +81,10 @@ Partial Public Class FrmBalcAcc
             textureClsR = New TextureBrush(imageOriginal)
         Else
             textureClsR = New TextureBrush(auxPic.Image)
-            My.Settings.FrmDisplay_ImmagineClsRiemp = ""
-            My.Settings.FrmDisplay_CampituraClsRiemp = "Nessuna"
+            If My.Settings.FrmDisplay_CampituraClsRiemp = "Immagine" Then
+                My.Settings.FrmDisplay_ImmagineClsRiemp = ""
+                My.Settings.FrmDisplay_CampituraClsRiemp = "Nessuna"
+            End If
         End If
 
         Dim textureMar As TextureBrush
@@ -86,8 +94,10 @@ Partial Public Class FrmBalcAcc
             textureMar = New TextureBrush(imageOriginal)
         Else
             textureMar = New TextureBrush(auxPic.Image)
-            My.Settings.FrmDisplay_ImmagineMarmo = ""
-            My.Settings.FrmDisplay_CampituraMarmo = "Nessuna"
+            If My.Settings.FrmDisplay_CampituraMarmo = "Immagine" Then
+                My.Settings.FrmDisplay_ImmagineMarmo = ""
+                My.Settings.FrmDisplay_CampituraMarmo = "Nessuna"
+            End If
         End If
 
         Dim SolidStretcha As New SolidBrush(My.Settings.FrmDisplay_ColoreCordolo)

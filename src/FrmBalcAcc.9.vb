@@ -242,8 +242,8 @@ Partial Public Class FrmBalcAcc
                 Dim bmp_out As New Drawing.Bitmap(PicTmp.Width, PicTmp.Height)
                 Dim Img As Graphics = Graphics.FromImage(bmp_out)
                 Img.Clear(Color.White)
-                DisegnaSezioneXX(PicTmp, 0, 0, PicTmp.Width, PicTmp.Height, Img)
                 PicTmp.Image = bmp_out
+                DisegnaSezioneXX(PicTmp, 0, 0, PicTmp.Width, PicTmp.Height, Img)
                 Img.Dispose()
 
                 ' Each drawing goes through the clipboard so that Paste can embed it. This
@@ -260,8 +260,8 @@ Partial Public Class FrmBalcAcc
                 Dim bmp_out As New Drawing.Bitmap(PicTmp.Width, PicTmp.Height)
                 Dim Img As Graphics = Graphics.FromImage(bmp_out)
                 Img.Clear(Color.White)
-                DisegnaSezioneYY(PicTmp, 0, 0, PicTmp.Width, PicTmp.Height, Img)
                 PicTmp.Image = bmp_out
+                DisegnaSezioneYY(PicTmp, 0, 0, PicTmp.Width, PicTmp.Height, Img)
                 Img.Dispose()
 
                 Clipboard.Clear()

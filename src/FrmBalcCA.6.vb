@@ -54,14 +54,16 @@ Partial Public Class FrmBalcCA
 
         Dim BT As TextureBrush
         ' If the texture file is missing, the brush is built from the picture box's current image,
-        ' which must then be set. The fill setting is also reset to "Nessuna", so no texture
-        ' branch below ever paints with that fallback brush.
+        ' which must then be set. An image fill is also reset to "Nessuna", so no texture branch
+        ' below ever paints with that fallback brush.
         If System.IO.File.Exists(ModFENRATRA.DirFileProg + My.Settings.FrmDisplay_ImmagineTavelloni) Then
             BT = New TextureBrush(Image.FromFile(ModFENRATRA.DirFileProg + My.Settings.FrmDisplay_ImmagineTavelloni))
         Else
             BT = New TextureBrush(auxPic.Image)
-            My.Settings.FrmDisplay_ImmagineTavelloni = ""
-            My.Settings.FrmDisplay_CampituraTavelloni = "Nessuna"
+            If My.Settings.FrmDisplay_CampituraTavelloni = "Immagine" Then
+                My.Settings.FrmDisplay_ImmagineTavelloni = ""
+                My.Settings.FrmDisplay_CampituraTavelloni = "Nessuna"
+            End If
         End If
 
         Dim CT As TextureBrush
@@ -69,8 +71,10 @@ Partial Public Class FrmBalcCA
             CT = New TextureBrush(Image.FromFile(ModFENRATRA.DirFileProg + My.Settings.FrmDisplay_ImmagineClsRiemp))
         Else
             CT = New TextureBrush(auxPic.Image)
-            My.Settings.FrmDisplay_ImmagineClsRiemp = ""
-            My.Settings.FrmDisplay_CampituraClsRiemp = "Nessuna"
+            If My.Settings.FrmDisplay_CampituraClsRiemp = "Immagine" Then
+                My.Settings.FrmDisplay_ImmagineClsRiemp = ""
+                My.Settings.FrmDisplay_CampituraClsRiemp = "Nessuna"
+            End If
         End If
 
         Dim MT As TextureBrush
@@ -78,8 +82,10 @@ Partial Public Class FrmBalcCA
             MT = New TextureBrush(Image.FromFile(ModFENRATRA.DirFileProg + My.Settings.FrmDisplay_ImmagineMarmo))
         Else
             MT = New TextureBrush(auxPic.Image)
-            My.Settings.FrmDisplay_ImmagineMarmo = ""
-            My.Settings.FrmDisplay_CampituraMarmo = "Nessuna"
+            If My.Settings.FrmDisplay_CampituraMarmo = "Immagine" Then
+                My.Settings.FrmDisplay_ImmagineMarmo = ""
+                My.Settings.FrmDisplay_CampituraMarmo = "Nessuna"
+            End If
         End If
 
         Dim SbrushTavell As New SolidBrush(My.Settings.FrmDisplay_ColoreTavelloni)

@@ -247,7 +247,7 @@ Public Class FrmDisplay
                 ' prefixes leaves the stored fill kind as it was.
                 If Mid(TxtCampituraCordolo.Text, 1, 6) = "Colore" Then
                     My.Settings.FrmDisplay_CampituraCordolo = "Colore"
-                    My.Settings.FrmDisplay_ColoreCordolo = ColorDialog1.Color
+                    My.Settings.FrmDisplay_ColoreCordolo = ToolStripButton3.BackColor
                 End If
                 If Mid(TxtCampituraCordolo.Text, 1, 8) = "Immagine" Then
                     My.Settings.FrmDisplay_CampituraCordolo = "Immagine"
@@ -293,10 +293,9 @@ Public Class FrmDisplay
 
                 If Mid(TxtCampituraMuro.Text, 1, 6) = "Colore" Then
                     My.Settings.FrmDisplay_CampituraMuratura = "Colore"
-                    ' The masonry colour is read from ColorDialog1, the same dialog that the curb
-                    ' colour button and Apri write to. The colour saved here is the last one any
-                    ' of them set.
-                    My.Settings.FrmDisplay_ColoreMuratura = ColorDialog1.Color
+                    ' Curb and masonry share ColorDialog1, so each colour is read from its own
+                    ' swatch button.
+                    My.Settings.FrmDisplay_ColoreMuratura = ToolStripButton18.BackColor
                 End If
                 If Mid(TxtCampituraMuro.Text, 1, 8) = "Immagine" Then
                     My.Settings.FrmDisplay_CampituraMuratura = "Immagine"
@@ -501,7 +500,7 @@ Public Class FrmDisplay
         Button1.Visible = True
     End Sub
 
-    Private Sub CheckBox3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
         TxtLba.Enabled = CheckBox3.Checked
         TxtFba.Enabled = CheckBox3.Checked
         Button1.Visible = True
@@ -512,19 +511,19 @@ Public Class FrmDisplay
         Button1.Visible = True
     End Sub
 
-    Private Sub TxtLba_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtLba_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtLba.TextChanged
         Button1.Visible = True
     End Sub
 
-    Private Sub TxtFba_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtFba_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtFba.TextChanged
         Button1.Visible = True
     End Sub
 
-    Private Sub TxtLba_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TxtLba_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtLba.KeyPress
         If e.KeyChar = "." Then e.KeyChar = ","
     End Sub
 
-    Private Sub TxtFba_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TxtFba_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtFba.KeyPress
         If e.KeyChar = "." Then e.KeyChar = ","
     End Sub
 
