@@ -94,7 +94,7 @@ Public Class clsGenVerSez
         Dim b As Double = s.LarghezzaFaccia(pos) - 2 * s.Copriferro(pos)
         For Each Dn As Integer In Diametri
             If Dn >= Max(D, s.minDFer) And Dn <= s.maxDFer Then
-                Dim n As Integer = Max(s.minNFer, CInt(Floor(area / (PI * Dn ^ 2 / 4))) + 1)
+                Dim n As Integer = Max(s.minNFer, CInt(Floor(area / (PI * Dn ^ 2 / 4) + 0.000001)) + 1)
                 If n * Dn + (n - 1) * Max(Dn, 20) <= b Then
                     Dim str As String = n & "f" & Dn
                     If pos = PosizioneFerri.As_inf Then
