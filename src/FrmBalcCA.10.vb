@@ -466,6 +466,7 @@ Partial Public Class FrmBalcCA
     End Sub
 
     Private Sub TSferri_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSferri.Click
+        FrmCA = Me
         ' The current bars and stirrups are saved so they can be restored if the edited bars fail
         ' the ultimate-state check.
         Dim strAsSupOld As String = strAsSup
@@ -517,7 +518,7 @@ Partial Public Class FrmBalcCA
         FrmFerri.TextBox4.Text = Pstaffe
 
         ' Tag carries the dialog's result back to this form. Only "ModifFerriYES" triggers a new
-        ' check.
+        ' check; then Tag holds the file name again, by which the main window finds this form.
         Me.Tag = "ModifFerriNO"
         FrmFerri.ShowDialog()
 
@@ -526,7 +527,7 @@ Partial Public Class FrmBalcCA
             'qui è corretto altrimenti il procedimento 
             'di correzione delle armatura facendo 
             TabControl1.SelectedIndex = 1
-            Me.Tag = ""
+            Me.Tag = NomeFileBalcCa
 
 
             If SolettaPiena Then
@@ -587,6 +588,8 @@ Partial Public Class FrmBalcCA
             Call DisegnaBalcone()
             Call ControllaStatoProgetto()
             TSsaveCA.Visible = True
+        Else
+            Me.Tag = NomeFileBalcCa
         End If
 
     End Sub

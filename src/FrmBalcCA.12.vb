@@ -153,4 +153,18 @@ Partial Public Class FrmBalcCA
         cmd.ExecuteNonQuery()
     End Sub
 
+    ' permette di visualizzare immagini a grandezza naturale
+    Private Sub PictureBox_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox1.MouseDown, PictureBox2.MouseDown, PictureBox4.MouseDown
+        Dim Pic As PictureBox = sender
+        Pic.BringToFront()
+        Pic.Dock = DockStyle.Fill
+        Pic.BackgroundImageLayout = ImageLayout.Center
+    End Sub
+
+    Private Sub PictureBox_MouseUp(sender As Object, e As MouseEventArgs) Handles PictureBox1.MouseUp, PictureBox2.MouseUp, PictureBox4.MouseUp
+        Dim Pic As PictureBox = sender
+        Pic.Dock = DockStyle.None
+        Pic.BackgroundImageLayout = If(Pic Is PictureBox1, ImageLayout.Stretch, ImageLayout.Zoom)
+    End Sub
+
 End Class

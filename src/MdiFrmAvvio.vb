@@ -230,6 +230,30 @@ click:
                 End If
             End If
         ElseIf Strings.Right(CurrentItem, 4) = "bcsc" Then
+            SaveFileDialogCA.Title = "Salva con Nome"
+            SaveFileDialogCA.FileName = ""
+            If SaveFileDialogCA.ShowDialog = DialogResult.OK Then
+                NewFile = SaveFileDialogCA.FileName
+                If NewFile <> CurrentItem Then
+                    For i As Integer = 0 To ListBoxProgAttivi.Items.Count - 1
+                        If ListBoxProgAttivi.Items.Item(i) = NewFile Then
+                            MsgBox("Impossibile Procedere!" & vbNewLine & "Progetto in Uso", MsgBoxStyle.Critical, "Salva con Nome Progetto Balcone in Cemento Armato")
+                            Exit Sub
+                        End If
+                    Next
+                    Try
+                        FrmCA = New FrmBalcCA
+                        FrmCA.NomeFileBalcCa = NewFile
+                        If File.Exists(NewFile) Then
+                            File.Delete(NewFile)
+                        End If
+                        My.Computer.FileSystem.CopyFile(CurrentItem, NewFile)
+                        CaricaFrmBalcCA()
+                    Catch
+                        MsgBox("Errore nella creazione del Nuovo Progetto Balcone in Cemento Armato:" & vbNewLine & NewFile & vbNewLine & Err.Description, MsgBoxStyle.Critical, "Salva con Nome Progetto Balcone in Cemento Armato")
+                    End Try
+                End If
+            End If
         End If
     End Sub
 

@@ -119,15 +119,36 @@ Module Programma
         Return f
     End Function
 
+    'Nuovo progetto in c.a. (soletta piena di 16 cm, luce 1,50 m) con intonaco e carico dei balconi 4 kN/m²
+    Public Function ProgettoCA() As String
+        Dim f As String = NuovoFile("bcsc")
+        Global.FENRATRA._2024.ModFENRATRA.ApriFileRecente(f)
+        Dim Frm As FrmBalcCA = Global.FENRATRA._2024.ModFENRATRA.FrmCA
+        Frm.Activate()
+        Frm.MyText1.Testo = "1,50"
+        Frm.MyText2.Testo = "16"
+        ConDialoghi(Sub() Frm.TScarichi.PerformClick(),
+                    Sub(d)
+                        Dim a As FrmAnalisi = d
+                        a.CheckBox1.Checked = True
+                        a.RadioButton4.Checked = True
+                        a.TSsave.PerformClick()
+                    End Sub)
+        Return f
+    End Function
+
     'Risposta a un messaggio: il pulsante scelto
     Public Function Premi(r As DialogResult) As Action(Of Form)
         Return Sub(f) f.DialogResult = r
     End Function
 
-    Private Function TestoDi(f As Form) As String
+    Private Function TestoDi(c As Control) As String
         Dim s As String = ""
-        For Each c As FieldInfo In f.GetType.GetFields(BindingFlags.Instance Or BindingFlags.NonPublic)
-            If c.FieldType Is GetType(String) Then s &= c.GetValue(f) & "|"
+        For Each campo As FieldInfo In c.GetType.GetFields(BindingFlags.Instance Or BindingFlags.NonPublic)
+            If campo.FieldType Is GetType(String) Then s &= campo.GetValue(c) & "|"
+        Next
+        For Each figlio As Control In c.Controls
+            s &= figlio.Text & "|" & TestoDi(figlio)
         Next
         Return s
     End Function

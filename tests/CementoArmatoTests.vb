@@ -1,0 +1,185 @@
+Imports FENRATRA._2024.ModFENRATRA
+
+Public Class CementoArmatoTests
+
+    Private Sub Verifica(ParamArray risposte() As Action(Of Form))
+        ConDialoghi(Sub() FrmCA.TSverifica.PerformClick(), risposte)
+    End Sub
+
+    <Fact>
+    Public Sub SolettaPienaVerificataSalvataERiaperta()
+        UI(Sub()
+               Avvia()
+               Dim f As String = ProgettoCA()
+               With FrmCA
+                   ' G1 = 25·0,16; SLU: 1,3·4 + 1,5·0,3 + 1,5·4
+                   Assert.Equal(4.0F, .G1, 3)
+                   Assert.Equal(11.65F, .QtSLU, 3)
+                   Verifica()
+                   Assert.True(.DatiCalcCA)
+                   Assert.Equal(11.65 * 1.5 ^ 2 / 2, .MeY, 2)
+                   Assert.True(.McRdY >= .MeY)
+                   ' il minimo 1,4/fyk·b·H = 498 mm² porta i ferri a 10ø8
+                   Assert.Equal("10f8", .strAsSup)
+                   Assert.Equal(503.0F, .AsSup)
+                   Assert.True(.WkFreq > 0 And .WkFreq <= .WlimFreq)
+                   Assert.Equal("[Verifica]: SLU [Momento  OK ]  [Taglio  OK ]  SLE [Fessuraz.  OK ]", .TreeView1.Nodes("Verifica").Text)
+                   Dim valori As Single() = {.McRdY, .VcRdY, .WkFreq, .WkQuasiP, .QtSLE_QuasiP, .hCald}
+                   .TSsaveCA.PerformClick()
+                   Assert.False(.TSsaveCA.Visible)
+                   .Close()
+                   ApriFileRecente(f)
+                   Dim letti As Single() = {FrmCA.McRdY, FrmCA.VcRdY, FrmCA.WkFreq, FrmCA.WkQuasiP, FrmCA.QtSLE_QuasiP, FrmCA.hCald}
+                   For i As Integer = 0 To valori.Length - 1
+                       Assert.Equal(valori(i), letti(i), 4)
+                   Next
+                   Assert.Equal("10f8", FrmCA.strAsSup)
+                   Assert.Equal("1,50", FrmCA.MyText1.Testo)
+                   Assert.Contains("503 (10ø8)", FrmCA.RichTextVerifica.Text)
+                   FrmCA.Close()
+               End With
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SolettaConMomentoMaggioreAumentaIFerri()
+        UI(Sub()
+               Avvia()
+               ProgettoCA()
+               FrmCA.MyText1.Testo = "3,00"
+               Verifica()
+               With FrmCA
+                   ' Med = 11,65·9/2 = 52,4 kN·m: i ferri crescono oltre il minimo di 10ø8
+                   Assert.True(.DatiCalcCA)
+                   Assert.True(.AsSup > 1000)
+                   Assert.True(.McRdY >= .MeY)
+                   Assert.Equal(.AsSup, .SezRet.As_inf)
+                   .TSsaveCA.Visible = False
+                   .Close()
+               End With
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SolettaConTravettiEPignatte()
+        UI(Sub()
+               Avvia()
+               ProgettoCA()
+               With FrmCA
+                   .RadioButton2.Checked = True
+                   Assert.False(.SolettaPiena)
+                   Assert.False(.MyText3.ReadOnlyMyT)
+                   ' caldana 4 cm, travetti 12 ogni 50 cm, pignatte 38×12
+                   Assert.Equal(4.0F, .hCald)
+                   Assert.Equal(25 * (0.04 + 0.12 * 12 / 50) + 8 * 0.12 * 38 / 50, .G1, 3)
+                   Verifica()
+                   Assert.True(.DatiCalcCA)
+                   Assert.Equal(.QtSLU * 0.5 * 1.5 ^ 2 / 2, .MeY, 2)
+                   Assert.True(.McRdY >= .MeY)
+                   Assert.Contains("As(mmq/50cm)", .RichTextVerifica.Text)
+                   Assert.StartsWith("[Verifica]: SLU [Momento  OK ]", .TreeView1.Nodes("Verifica").Text)
+                   .TSsaveCA.Visible = False
+                   .Close()
+               End With
+           End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData(DialogResult.Yes, "[Verifica]: SLU [Momento  KO ]")>
+    <InlineData(DialogResult.No, "[Verifica]: SLU [Momento  OK ]")>
+    Public Sub FerriModificatiAMano(risposta As DialogResult, esito As String)
+        UI(Sub()
+               Avvia()
+               Dim f As String = ProgettoCA()
+               Verifica()
+               Dim msg As List(Of String) = ConDialoghi(Sub() FrmCA.TSferri.PerformClick(),
+                                                        Sub(d)
+                                                            Dim fe As FrmFerri = d
+                                                            Assert.Equal("10f8", fe.TextBox1.Text)
+                                                            fe.TextBox1.Text = "2f8"
+                                                            fe.Button1.PerformClick()
+                                                        End Sub,
+                                                        Premi(risposta))
+               Assert.Contains("Controllo Ferri", msg(1))
+               With FrmCA
+                   Assert.StartsWith(esito, .TreeView1.Nodes("Verifica").Text)
+                   Assert.Equal(If(risposta = DialogResult.Yes, "2f8", "10f8"), .strAsSup)
+                   Assert.Equal(f, .Tag)
+                   .TSsaveCA.Visible = False
+                   .Close()
+               End With
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MaterialiCalcolatiDallaClasse()
+        UI(Sub()
+               Avvia()
+               ProgettoCA()
+               ConDialoghi(Sub() FrmCA.TSmateriali.PerformClick(),
+                           Sub(d)
+                               Dim m As FrmMatCa = d
+                               m.ComboBox1.SelectedItem = "C32/40"
+                               ' fck = 0,83·40; fcd = 0,85·33,2/1,5; fctm = 0,3·33,2^(2/3)
+                               Assert.Equal("33,20", m.MyText2.Testo)
+                               Assert.Equal("18,81", m.MyText12.Testo)
+                               Assert.Equal("3,10", m.MyText6.Testo)
+                               m.TSsave.PerformClick()
+                           End Sub)
+               With FrmCA
+                   Assert.Equal("C32/40", .ClasseCls)
+                   Assert.Equal(18.81F, .Fcd)
+                   Assert.Equal("Calcestruzzo Classe C32/40", .Label6.Text)
+                   Assert.True(.TSsaveCA.Visible)
+                   .TSsaveCA.Visible = False
+                   .Close()
+               End With
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CoefficientiSLEAlProgetto()
+        UI(Sub()
+               Avvia()
+               ProgettoCA()
+               ConDialoghi(Sub() FrmCA.TScoefSic.PerformClick(),
+                           Sub(d)
+                               Dim c As FrmCoefSic = d
+                               Assert.Equal("0,4", c.TxtWlimFreq.Text)
+                               c.TSsave.Visible = False
+                               Dim tasto As New KeyPressEventArgs("."c)
+                               GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c.TxtWlimQuasiP, {tasto})
+                               Assert.Equal(","c, tasto.KeyChar)
+                               Assert.True(c.TSsave.Visible)
+                               c.TxtWlimFreq.Text = "0,2"
+                               c.TSsave.PerformClick()
+                           End Sub)
+               Assert.Equal(0.2F, FrmCA.WlimFreq)
+               FrmCA.TSsaveCA.Visible = False
+               FrmCA.Close()
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub IngrandimentoDelleImmagini()
+        UI(Sub()
+               Avvia()
+               ProgettoCA()
+               Dim giu As Reflection.MethodInfo = GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+               Dim su As Reflection.MethodInfo = GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+               Dim e As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
+               For Each Pic As PictureBox In {FrmCA.PictureBox1, FrmCA.PictureBox2, FrmCA.PictureBox4}
+                   Dim layout As ImageLayout = Pic.BackgroundImageLayout
+                   giu.Invoke(Pic, {e})
+                   Assert.Equal(DockStyle.Fill, Pic.Dock)
+                   Assert.Equal(ImageLayout.Center, Pic.BackgroundImageLayout)
+                   su.Invoke(Pic, {e})
+                   Assert.Equal(DockStyle.None, Pic.Dock)
+                   Assert.Equal(layout, Pic.BackgroundImageLayout)
+               Next
+               FrmCA.TSsaveCA.Visible = False
+               FrmCA.Close()
+           End Sub)
+    End Sub
+
+End Class
