@@ -51,7 +51,7 @@ Public Class MdiFrmAvvio
         Major1 = My.Application.Info.Version.Major
         Minor1 = My.Application.Info.Version.Minor
         Revision1 = My.Application.Info.Version.Revision
-        StringaCompleta = myWebClient.DownloadString("https://www.elrovex.it/SIM_Download/YOUR_DOWNLOAD_KEY/update.php?strQuery=SELECT * FROM mz_LastVersion Where CodSoftware='" & CodSoftware & "'")
+        StringaCompleta = myWebClient.DownloadString(My.Settings.IndirizzoAggiornamenti & "?strQuery=SELECT * FROM mz_LastVersion Where CodSoftware='" & CodSoftware & "'")
         If Err.Number <> 0 Then
             If ClickControlla Then
                 StrMessaggio = "Impossibile connettersi al Server" & ControlChars.Lf & ControlChars.Lf & Err.Description & ControlChars.Lf & ControlChars.Lf & "Assicurarsi di essere connessi ad internet" & ControlChars.Lf & "oppure" & ControlChars.Lf & "Riprovare più tardi."

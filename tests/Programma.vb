@@ -44,7 +44,11 @@ Module Programma
     End Property
 
     Public Function Avvia() As MdiFrmAvvio
-        If Not Moduli.MdiFrmAvvio.Visible Then Moduli.MdiFrmAvvio.Show()
+        If Not Moduli.MdiFrmAvvio.Visible Then
+            'all'avvio il controllo degli aggiornamenti chiede a questa macchina, dove nessuno risponde
+            Global.FENRATRA._2024.My.MySettings.Default("IndirizzoAggiornamenti") = "http://127.0.0.1:9/update.php"
+            Moduli.MdiFrmAvvio.Show()
+        End If
         Application.DoEvents()
         Return Moduli.MdiFrmAvvio
     End Function

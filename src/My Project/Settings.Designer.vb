@@ -590,6 +590,15 @@ Namespace My
                 Return CType(Me("SezioniSimConnectionString"),String)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://www.elrovex.it/SIM_Download/YOUR_DOWNLOAD_KEY/update.php")>  _
+        Public ReadOnly Property IndirizzoAggiornamenti() As String
+            Get
+                Return CType(Me("IndirizzoAggiornamenti"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
