@@ -305,7 +305,7 @@ Partial Public Class FrmBalcAcc
             strSql = strSql & "pSpCls=" & "'" & pSpCls & "', "
             'Dati Resistenza Materiali
             strSql = strSql & "Materiale=" & "'" & Replace(Mat, "'", "''") & "', "
-            strSql = strSql & "DescrMat=" & "'" & Replace(descrMat, "'", "''") & " ', "
+            strSql = strSql & "DescrMat=" & "'" & Replace(descrMat, "'", "''") & "', "
             strSql = strSql & "fyk=" & "'" & fyk & "', "
             strSql = strSql & "ftk=" & "'" & ftk & "', "
             strSql = strSql & "E=" & "'" & Model & "', "
