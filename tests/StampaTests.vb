@@ -71,9 +71,10 @@ Public Class StampaTests
                Avvia()
                ProgettoAcciaio("IPE 160")
                FrmAcc.TabControl1.SelectedIndex = 2
-               Dim prima As Integer = IO.Directory.GetFiles(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Image")).Length
+               Dim dir As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Image")
+               Dim prima As Integer = If(IO.Directory.Exists(dir), IO.Directory.GetFiles(dir).Length, 0)
                FrmAcc.Button2.PerformClick()
-               Assert.Equal(prima + 1, IO.Directory.GetFiles(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Image")).Length)
+               Assert.Equal(prima + 1, IO.Directory.GetFiles(dir).Length)
                ' l'incastro è la linea verticale a 10 mm
                Assert.True(Scuri(Pagina(), 10) > 100)
                FrmAcc.TSsave.Visible = False
