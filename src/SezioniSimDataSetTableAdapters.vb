@@ -54,7 +54,7 @@ Namespace SezioniSimDataSetTableAdapters
         End Function
 
         Public Overridable Function Fill(ByVal dataTable As DataTable) As Integer
-            If (Me.ClearBeforeFill = True) AndAlso dataTable.Rows.Count > 0 Then
+            If (Me.ClearBeforeFill = True) Then
                 dataTable.Clear()
             End If
             'Le righe lette si aggiungono una per volta, così chi è legato alla tabella le vede

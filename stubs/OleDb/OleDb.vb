@@ -47,10 +47,11 @@ Namespace Global.System.Data.OleDb
 
         'Come il motore Access, non crea un file che non esiste
         Public Overrides Sub Open()
-            If Not IO.File.Exists(DataSource) Then
-                Throw New IO.FileNotFoundException("File non trovato: " & DataSource, DataSource)
+            Dim file As String = DataSource
+            If Not IO.File.Exists(file) Then
+                Throw New IO.FileNotFoundException("File non trovato: " & file, file)
             End If
-            Sqlite.ConnectionString = "Data Source=" & DataSource & ";Pooling=False"
+            Sqlite.ConnectionString = "Data Source=" & file & ";Pooling=False"
             Sqlite.Open()
         End Sub
 
