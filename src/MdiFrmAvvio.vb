@@ -13,6 +13,8 @@ Public Class MdiFrmAvvio
         End If
         ControllaAggiornamenti(False)
         ImpostaMenu()
+        'sotto Mono l'area MDI copre la barra finché questa non viene riportata in cima
+        BarraOrizz.SendToBack() : BarraOrizz.BringToFront()
     End Sub
 
     Private Sub MdiFrmAvvio_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing

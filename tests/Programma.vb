@@ -100,6 +100,14 @@ Module Programma
         If f.GetType.Name = "MessageBoxForm" Then f.DialogResult = DialogResult.No Else f.Close()
     End Sub
 
+    'Connessione di Mono al server X: sotto Mono ogni controllo è una finestra X (Handle), la cui
+    'misura vera Bounds non sempre segue
+    Public ReadOnly Property SchermoX As IntPtr
+        Get
+            Return Type.GetType("System.Windows.Forms.XplatUIX11, System.Windows.Forms").GetField("DisplayHandle", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        End Get
+    End Property
+
     'Clic del mouse su un controllo che non ha PerformClick
     Public Sub Clicca(c As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
