@@ -145,6 +145,8 @@ click:
         If IsNothing(ListBoxProgAttivi.SelectedItem) Then
             Exit Sub
         End If
+        'sotto Mono Activate solleva Deactivate e Activated solo se il progetto in primo piano è il controllo attivo
+        ActiveControl = ActiveMdiChild
         For Each ChildForm In MdiChildren
             If ChildForm.Tag = ListBoxProgAttivi.SelectedItem.ToString Then
                 ChildForm.Activate()
@@ -158,6 +160,7 @@ click:
         If IsNothing(ListBoxProgAttivi.SelectedItem) Then
             Exit Sub
         End If
+        ActiveControl = ActiveMdiChild
         For Each ChildForm In MdiChildren
             If ChildForm.Tag = ListBoxProgAttivi.SelectedItem.ToString Then
                 ChildForm.Activate()
@@ -172,6 +175,7 @@ click:
         If IsNothing(ListBoxProgAttivi.SelectedItem) Then
             Exit Sub
         End If
+        ActiveControl = ActiveMdiChild
         For Each ChildForm In MdiChildren
             If ChildForm.Tag = ListBoxProgAttivi.SelectedItem.ToString Then
                 ChildForm.Activate()
@@ -271,6 +275,11 @@ click:
         ToolTipSaveAs.SetToolTip(BtnSaveAs, NomeProgetto)
         ToolTipClose.SetToolTip(BtnChiudi, NomeProgetto)
 
+    End Sub
+
+    Private Sub ListBoxProgAttivi_Click(sender As Object, e As EventArgs) Handles ListBoxProgAttivi.Click
+        'il progetto in primo piano resta il controllo attivo anche se la scelta non cambia
+        ActiveControl = ActiveMdiChild
     End Sub
 
     Private Sub TimerClose_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerClose.Tick

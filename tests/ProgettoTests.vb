@@ -26,6 +26,32 @@ Public Class ProgettoTests
     End Sub
 
     <Fact>
+    Public Sub CambioDiProgettoDallaListaSalvaNelFileGiusto()
+        UI(Sub()
+               Dim Frm As MdiFrmAvvio = Avvia()
+               Dim a As String = NuovoFile("bcsa"), b As String = NuovoFile("bcsc")
+               ApriFileRecente(a)
+               ApriFileRecente(b)
+               Dim FileA As Byte() = IO.File.ReadAllBytes(a)
+               'come un clic nella lista dei progetti aperti
+               For Each f As String In {a, b, a, b}
+                   Frm.ActiveControl = Frm.ListBoxProgAttivi
+                   Frm.ListBoxProgAttivi.SelectedItem = f
+                   Clicca(Frm.ListBoxProgAttivi)
+               Next
+               FrmCA.MyText1.Testo = "2,00"
+               Frm.Salva.PerformClick()
+               Assert.False(FrmCA.TSsaveCA.Visible)
+               Assert.Equal(FileA, IO.File.ReadAllBytes(a))
+               FrmCA.Close()
+               FrmAcc.Close()
+               ApriFileRecente(b)
+               Assert.Equal("2,00", FrmCA.MyText1.Testo)
+               FrmCA.Close()
+           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ApriFileMancanteODiAltroTipoFallisce()
         UI(Sub()
             Avvia()
