@@ -150,17 +150,24 @@ Partial Public Class FrmBalcAcc
 
     End Sub
 
+    'posto e misura dell'immagine prima dell'ingrandimento
+    Private RettangoloPic As Rectangle
+
     ''' <summary>
     ''' While the button is held, the image fills the form at natural size. MouseUp restores the
     ''' zoomed view.
     ''' </summary>
     Private Sub PictureBox4_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox4.MouseDown
+        RettangoloPic = PictureBox4.Bounds
         PictureBox4.Dock = DockStyle.Fill
         PictureBox4.BackgroundImageLayout = ImageLayout.Center
     End Sub
 
     Private Sub PictureBox4_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox4.MouseUp
+        'sotto Mono Dock = None rimette solo i valori di Bounds, non la finestra: la si ridimensiona da quelli pieni
+        PictureBox4.Bounds = PictureBox4.Bounds
         PictureBox4.Dock = DockStyle.None
+        PictureBox4.Bounds = RettangoloPic
         PictureBox4.BackgroundImageLayout = ImageLayout.Zoom
     End Sub
 
@@ -538,6 +545,7 @@ Partial Public Class FrmBalcAcc
     End Sub
     ' permette di visualizzare immagini a grandezza naturale
     Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
+        RettangoloPic = PictureBox1.Bounds
         ' BringToFront keeps the enlarged image above sibling controls while it is docked to fill.
         PictureBox1.BringToFront()
         PictureBox1.Dock = DockStyle.Fill
@@ -546,7 +554,9 @@ Partial Public Class FrmBalcAcc
     End Sub
 
     Private Sub PictureBox1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseUp
+        PictureBox1.Bounds = PictureBox1.Bounds
         PictureBox1.Dock = DockStyle.None
+        PictureBox1.Bounds = RettangoloPic
         PictureBox1.BackgroundImageLayout = ImageLayout.Zoom
     End Sub
 

@@ -153,9 +153,13 @@ Partial Public Class FrmBalcCA
         cmd.ExecuteNonQuery()
     End Sub
 
+    'posto e misura dell'immagine prima dell'ingrandimento
+    Private RettangoloPic As Rectangle
+
     ' permette di visualizzare immagini a grandezza naturale
     Private Sub PictureBox_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox1.MouseDown, PictureBox2.MouseDown, PictureBox4.MouseDown
         Dim Pic As PictureBox = sender
+        RettangoloPic = Pic.Bounds
         Pic.BringToFront()
         Pic.Dock = DockStyle.Fill
         Pic.BackgroundImageLayout = ImageLayout.Center
@@ -163,7 +167,10 @@ Partial Public Class FrmBalcCA
 
     Private Sub PictureBox_MouseUp(sender As Object, e As MouseEventArgs) Handles PictureBox1.MouseUp, PictureBox2.MouseUp, PictureBox4.MouseUp
         Dim Pic As PictureBox = sender
+        'sotto Mono Dock = None rimette solo i valori di Bounds, non la finestra: la si ridimensiona da quelli pieni
+        Pic.Bounds = Pic.Bounds
         Pic.Dock = DockStyle.None
+        Pic.Bounds = RettangoloPic
         Pic.BackgroundImageLayout = If(Pic Is PictureBox1, ImageLayout.Stretch, ImageLayout.Zoom)
     End Sub
 

@@ -160,23 +160,32 @@ Public Class CementoArmatoTests
            End Sub)
     End Sub
 
+    Private Declare Function XGetGeometry Lib "libX11" (d As IntPtr, w As IntPtr, ByRef radice As IntPtr, ByRef x As Integer, ByRef y As Integer, ByRef larghezza As Integer, ByRef altezza As Integer, ByRef bordo As Integer, ByRef bit As Integer) As Integer
+
     <Fact>
     Public Sub IngrandimentoDelleImmagini()
         UI(Sub()
                Avvia()
                ProgettoCA()
+               ApriFileRecente(NuovoFile("bcsa"))
                Dim giu As Reflection.MethodInfo = GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
                Dim su As Reflection.MethodInfo = GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
                Dim e As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
-               For Each Pic As PictureBox In {FrmCA.PictureBox1, FrmCA.PictureBox2, FrmCA.PictureBox4}
-                   Dim layout As ImageLayout = Pic.BackgroundImageLayout
+               For Each Pic As PictureBox In {FrmCA.PictureBox1, FrmCA.PictureBox2, FrmCA.PictureBox4, FrmAcc.PictureBox4}
+                   Dim layout As ImageLayout = Pic.BackgroundImageLayout, posto As Rectangle = Pic.Bounds
                    giu.Invoke(Pic, {e})
                    Assert.Equal(DockStyle.Fill, Pic.Dock)
                    Assert.Equal(ImageLayout.Center, Pic.BackgroundImageLayout)
                    su.Invoke(Pic, {e})
-                   Assert.Equal(DockStyle.None, Pic.Dock)
+                   Application.DoEvents()
+                   'anche la finestra X dell'immagine torna alla sua misura, non solo Bounds
+                   Dim r As IntPtr, x, y, l, h, b, bit As Integer
+                   XGetGeometry(SchermoX, Pic.Handle, r, x, y, l, h, b, bit)
+                   Assert.Equal(posto, Pic.Bounds)
+                   Assert.Equal(Pic.ClientSize, New Size(l, h))
                    Assert.Equal(layout, Pic.BackgroundImageLayout)
                Next
+               FrmAcc.Close()
                FrmCA.TSsaveCA.Visible = False
                FrmCA.Close()
            End Sub)
