@@ -101,6 +101,8 @@ SezioneDiCalcolo:
             DatiCalcAcc = False
             RichTextVerifica.Text = "Verifica non Eseguita"
             CategEdif = ComboBox2.Text
+            CalcolaCarichi()
+            RiempiTextDaAnalisiCarichi()
         End If
     End Sub
 

@@ -245,6 +245,8 @@ Partial Public Class FrmBalcCA
             DatiCalcCA = False
             RichTextVerifica.Text = "Verifica non Eseguita"
             CategEdif = ComboBox2.Text
+            CalcolaCarichi()
+            RiempiTextDaAnalisiCarichi()
 
         End If
 

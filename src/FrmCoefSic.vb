@@ -127,6 +127,8 @@ Public Class FrmCoefSic
             FrmAcc.TSsave.Visible = True
             FrmAcc.DatiCalcAcc = False
             FrmAcc.RichTextVerifica.Text = "Verifica non Eseguita"
+            FrmAcc.CalcolaCarichi()
+            FrmAcc.RiempiTextDaAnalisiCarichi()
 
         End If
         If frmChiamante = "FrmCA" Then
@@ -179,6 +181,8 @@ Public Class FrmCoefSic
             FrmCA.TSsaveCA.Visible = True
             FrmCA.DatiCalcCA = False
             FrmCA.RichTextVerifica.Text = "Verifica non Eseguita"
+            FrmCA.CalcolaCarichi()
+            FrmCA.RiempiTextDaAnalisiCarichi()
         End If
         ' Clearing the flag before Close lets FormClosing skip the save prompt.
         TSsave.Visible = False

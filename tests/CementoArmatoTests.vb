@@ -138,10 +138,11 @@ Public Class CementoArmatoTests
     End Sub
 
     <Fact>
-    Public Sub CoefficientiSLEAlProgetto()
+    Public Sub CoefficientiAlProgettoENelCalcolo()
         UI(Sub()
                Avvia()
                ProgettoCA()
+               Verifica()
                ConDialoghi(Sub() FrmCA.TScoefSic.PerformClick(),
                            Sub(d)
                                Dim c As FrmCoefSic = d
@@ -152,9 +153,14 @@ Public Class CementoArmatoTests
                                Assert.Equal(","c, tasto.KeyChar)
                                Assert.True(c.TSsave.Visible)
                                c.TxtWlimFreq.Text = "0,2"
+                               c.TxtCoefAz1.Text = "1,4"
                                c.TSsave.PerformClick()
                            End Sub)
                Assert.Equal(0.2F, FrmCA.WlimFreq)
+               ' SLU: 1,4·4 + 1,5·0,3 + 1,5·4
+               Assert.Equal("12,05", FrmCA.MyTextQtSLU.Testo)
+               Verifica()
+               Assert.Equal(12.05 * 1.5 ^ 2 / 2, FrmCA.MeY, 2)
                FrmCA.TSsaveCA.Visible = False
                FrmCA.Close()
            End Sub)
