@@ -112,6 +112,26 @@ Public Class CementoArmatoTests
     End Sub
 
     <Fact>
+    Public Sub FerriVuotiDannoIlMessaggio()
+        UI(Sub()
+               Avvia()
+               ProgettoCA()
+               Verifica()
+               ConDialoghi(Sub() FrmCA.TSferri.PerformClick(),
+                           Sub(d)
+                               Dim fe As FrmFerri = d
+                               fe.TextBox1.Text = ""
+                               Dim msg As List(Of String) = ConDialoghi(Sub() fe.Button1.PerformClick())
+                               Assert.Contains("Armatura Superiore non corretta (es. 2f12 + 3f14)", msg.Single())
+                               fe.Close()
+                           End Sub)
+               Assert.Equal("10f8", FrmCA.strAsSup)
+               FrmCA.TSsaveCA.Visible = False
+               FrmCA.Close()
+           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub MaterialiCalcolatiDallaClasse()
         UI(Sub()
                Avvia()

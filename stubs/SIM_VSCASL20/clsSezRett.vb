@@ -106,7 +106,7 @@ Public Class clsSezRett
     'Termini {numero, diametro} di una stringa come "2f12 + 3f14"
     Friend Shared Function Ferri(strAs As String) As List(Of Integer())
         Dim l As New List(Of Integer())
-        For Each t As String In Replace(Replace(strAs & "", " ", ""), "F", "f").Split("+"c)
+        For Each t As String In Split(Replace(Replace(strAs & "", " ", ""), "F", "f"), "+")
             Dim p As Integer = InStr(t, "f")
             If p > 1 Then
                 Dim n As Integer = CInt(Val(Left(t, p - 1))), D As Integer = CInt(Val(Mid(t, p + 1)))
