@@ -141,7 +141,7 @@ Public Class FrmDisplay
                 TxtHcordolo.Text = My.Settings.FrmDisplay_AltezzaCordolo
             Else
                 ToolStrip1.Enabled = False
-                Panel8.Enabled = False
+                TxtBcordolo.Enabled = False : TxtHcordolo.Enabled = False
             End If
 
             CheckBox4.Checked = My.Settings.FrmDisplay_Muratura

@@ -89,10 +89,15 @@ Public Class StampaTests
                ProgettoAcciaio("IPE 160")
                FrmAcc.TabControl1.SelectedIndex = 0
                Try
-                   Impostazioni.Default.FrmDisplay_Cordolo = True
+                   Impostazioni.Default.FrmDisplay_Cordolo = False
                    ConDialoghi(Sub() FrmAcc.EntityDisplay.PerformClick(),
                                Sub(d)
                                    Dim Disp As FrmDisplay = d
+                                   'senza cordolo la muratura resta modificabile; con la spunta il cordolo torna
+                                   Assert.True(Disp.ToolStrip6.Enabled And Disp.Panel8.Enabled)
+                                   Assert.False(Disp.TxtBcordolo.Enabled)
+                                   Disp.CheckBox1.Checked = True
+                                   Assert.True(Disp.ToolStrip1.Enabled And Disp.TxtBcordolo.Enabled And Disp.TxtHcordolo.Enabled)
                                    ConDialoghi(Sub() Disp.ToolStripButton3.PerformClick(),
                                                Sub(c)
                                                    Disp.ColorDialog1.Color = Color.Red
