@@ -12,15 +12,28 @@ Partial Public Class FrmBalcCA
 
         RadioButton1.Checked = SolettaPiena
         RadioButton2.Checked = Not SolettaPiena
-        PictureBox1.BackgroundImage = If(SolettaPiena, My.Resources.BalcCa1, My.Resources.BalcCa2)
-        PictureBox2.BackgroundImage = If(SolettaPiena, My.Resources.Soletta1, My.Resources.Soletta2)
-        For Each MyT As MyText In {MyText3, MyText4, MyText5}
-            MyT.ReadOnlyMyT = SolettaPiena
-            MyT.ColoreSfondo = If(SolettaPiena, Color.LightGray, Color.White)
-        Next
-        For Each Lbl As Label In {Label3, Label4, Label5}
-            Lbl.ForeColor = If(SolettaPiena, Color.Gray, Color.Black)
-        Next
+        MyText3.ReadOnlyMyT = SolettaPiena
+        MyText4.ReadOnlyMyT = SolettaPiena
+        MyText5.ReadOnlyMyT = SolettaPiena
+        If SolettaPiena = True Then
+            PictureBox1.BackgroundImage = My.Resources.BalcCa1
+            PictureBox2.BackgroundImage = My.Resources.Soletta1
+            MyText3.ColoreSfondo = Color.LightGray
+            MyText4.ColoreSfondo = Color.LightGray
+            MyText5.ColoreSfondo = Color.LightGray
+            Label3.ForeColor = Color.Gray
+            Label4.ForeColor = Color.Gray
+            Label5.ForeColor = Color.Gray
+        Else
+            PictureBox1.BackgroundImage = My.Resources.BalcCa2
+            PictureBox2.BackgroundImage = My.Resources.Soletta2
+            MyText3.ColoreSfondo = Color.White
+            MyText4.ColoreSfondo = Color.White
+            MyText5.ColoreSfondo = Color.White
+            Label3.ForeColor = Color.Black
+            Label4.ForeColor = Color.Black
+            Label5.ForeColor = Color.Black
+        End If
         CheckBox2.Checked = ArmForchettoni
 
         Label6.Text = "Calcestruzzo Classe " & ClasseCls
@@ -65,11 +78,20 @@ Partial Public Class FrmBalcCA
         End If
 
         Determ_QtotSLU()
-        QtSLU = Qtot.Skip(1).Max()
+        QtSLU = 0
+        For i As Integer = 1 To nCombinaz
+            If QtSLU < Qtot(i) Then QtSLU = Qtot(i)
+        Next
         Determ_QtotSLE_Freq()
-        QtSLE_Freq = Qtot.Skip(1).Max()
+        QtSLE_Freq = 0
+        For i As Integer = 1 To nCombinaz
+            If QtSLE_Freq < Qtot(i) Then QtSLE_Freq = Qtot(i)
+        Next
         Determ_QtotSLE_QuasiP()
-        QtSLE_QuasiP = Qtot.Skip(1).Max()
+        QtSLE_QuasiP = 0
+        For i As Integer = 1 To nCombinaz
+            If QtSLE_QuasiP < Qtot(i) Then QtSLE_QuasiP = Qtot(i)
+        Next
 
         DatiCalcCA = False
         RichTextVerifica.Text = "Verifica non Eseguita"

@@ -72,19 +72,27 @@ Public Class FrmNeve
             Exit Sub
         End If
         Calcola_qs()
-        Dim frm As Object = Nothing
-        If FrmChiamante = "FrmAcc" Then frm = FrmAcc
-        If FrmChiamante = "FrmCA" Then frm = FrmCA
-        If frm IsNot Nothing Then
-            frm.Zona = zona
-            frm.Hslm = CSng(MyText1.Testo)
-            frm.Ce = CSng(MyText2.Testo)
-            frm.Ct = CSng(MyText3.Testo)
-            frm.miu = CSng(MyText4.Testo)
-            frm.strQsk = TextBox1.Text
-            frm.Qsk = qsk
-            frm.strQs = TextBox2.Text
-            frm.Q3 = qs
+        If FrmChiamante = "FrmAcc" Then
+            FrmAcc.Zona = zona
+            FrmAcc.Hslm = MyText1.Testo
+            FrmAcc.Ce = MyText2.Testo
+            FrmAcc.Ct = MyText3.Testo
+            FrmAcc.miu = MyText4.Testo
+            FrmAcc.strQsk = TextBox1.Text
+            FrmAcc.Qsk = qsk
+            FrmAcc.strQs = TextBox2.Text
+            FrmAcc.Q3 = qs
+        End If
+        If FrmChiamante = "FrmCA" Then
+            FrmCA.Zona = zona
+            FrmCA.Hslm = MyText1.Testo
+            FrmCA.Ce = MyText2.Testo
+            FrmCA.Ct = MyText3.Testo
+            FrmCA.miu = MyText4.Testo
+            FrmCA.strQsk = TextBox1.Text
+            FrmCA.Qsk = qsk
+            FrmCA.strQs = TextBox2.Text
+            FrmCA.Q3 = qs
         End If
         FrmAnalisi.TxtCarNeve.Text = TextBox2.Text
         FrmAnalisi.MyTextQ3.Testo = FormatNumber(qs, 2)
