@@ -41,19 +41,26 @@ Public Class CementoArmatoTests
            End Sub)
     End Sub
 
-    <Fact>
-    Public Sub SolettaConMomentoMaggioreAumentaIFerri()
+    <Theory>
+    <InlineData("3,00", True)>
+    <InlineData("8,00", False)>
+    Public Sub SolettaConMomentoMaggioreAumentaIFerri(luce As String, verificata As Boolean)
         UI(Sub()
                Avvia()
                ProgettoCA()
-               FrmCA.MyText1.Testo = "3,00"
+               FrmCA.MyText1.Testo = luce
                Verifica()
                With FrmCA
-                   ' Med = 11,65·9/2 = 52,4 kN·m: i ferri crescono oltre il minimo di 10ø8
-                   Assert.True(.DatiCalcCA)
-                   Assert.True(.AsSup > 1000)
-                   Assert.True(.McRdY >= .MeY)
-                   Assert.Equal(.AsSup, .SezRet.As_inf)
+                   Assert.Equal(verificata, .DatiCalcCA)
+                   If verificata Then
+                       ' Med = 11,65·9/2 = 52,4 kN·m: i ferri crescono oltre il minimo di 10ø8
+                       Assert.True(.AsSup > 1000)
+                       Assert.True(.McRdY >= .MeY)
+                       Assert.Equal(.AsSup, .SezRet.As_inf)
+                   Else
+                       ' Med = 11,65·64/2 = 373 kN·m: i ferri che entrano in 1 m di soletta non bastano
+                       Assert.Contains("non entrano altri ferri", .RichTextVerifica.Text)
+                   End If
                    .TSsaveCA.Visible = False
                    .Close()
                End With

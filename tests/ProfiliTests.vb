@@ -30,21 +30,28 @@ Public Class ProfiliTests
     End Sub
 
     <Fact>
-    Public Sub IlCatalogoSiLeggeESiAggiorna()
+    Public Sub IlCatalogoSiAggiornaDallaFinestraDeiProfili()
         Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "fenratra_" & Guid.NewGuid.ToString("N"))
         IO.Directory.CreateDirectory(IO.Path.Combine(dir, "Settings"))
         IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Settings", "SezioniSim.db"), IO.Path.Combine(dir, "Settings", "SezioniSim.db"))
         AppDomain.CurrentDomain.SetData("DataDirectory", dir)
         Try
-            Dim ds As New SezioniSimDataSet
-            Dim ta As New TableAdapterManager With {.ProfiliTableAdapter = New ProfiliTableAdapter}
-            Assert.Equal(42, ta.ProfiliTableAdapter.Fill(ds.Profili))
-            Dim riga As SezioniSimDataSet.ProfiliRow = ds.Profili.Single(Function(r) r.Sigla = "HE 200 A")
-            Assert.Equal(190.0, riga.Altezza)
-            riga.Massa = 42.5
-            ds.Profili.AddProfiliRow(99, "IPE", "IPE 999", 999, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1)
-            Assert.Equal(2, ta.UpdateAll(ds))
-
+            UI(Sub()
+                   Avvia()
+                   ApriFileRecente(NuovoFile("bcsa"))
+                   FrmAcc.Activate()
+                   ConDialoghi(Sub() FrmAcc.TSprofili.PerformClick(),
+                               Sub(d)
+                                   Dim Frm As FrmProfili = d
+                                   Dim riga As SezioniSimDataSet.ProfiliRow = Frm.SezioniSimDataSet.Profili.Single(Function(r) r.Sigla = "HE 200 A")
+                                   Assert.Equal(190.0, riga.Altezza)
+                                   riga.Massa = 42.5
+                                   Frm.SezioniSimDataSet.Profili.AddProfiliRow(99, "IPE", "IPE 999", 999, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1)
+                                   Frm.ProfiliBindingNavigatorSaveItem.PerformClick()
+                                   Frm.Close()
+                               End Sub)
+                   FrmAcc.Close()
+               End Sub)
             Dim letto As New SezioniSimDataSet
             Assert.Equal(43, New ProfiliTableAdapter().Fill(letto.Profili))
             Assert.Equal(42.5, letto.Profili.Single(Function(r) r.Sigla = "HE 200 A").Massa)

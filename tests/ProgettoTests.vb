@@ -25,6 +25,57 @@ Public Class ProgettoTests
            End Sub)
     End Sub
 
+    Private Function NomeNuovo(estensione As String) As String
+        Return IO.Path.Combine(IO.Path.GetTempPath(), "fenratra_" & Guid.NewGuid.ToString("N") & "." & estensione)
+    End Function
+
+    <Theory>
+    <InlineData("bcsa")>
+    <InlineData("bcsc")>
+    Public Sub NuovoProgettoDallaFinestraPrincipale(estensione As String)
+        UI(Sub()
+               Dim Frm As MdiFrmAvvio = Avvia()
+               Dim f As String = NomeNuovo(estensione)
+               If estensione = "bcsa" Then
+                   ConDialoghi(Sub() Frm.Btn2NewAc.PerformClick(), SalvaCome(Frm.SaveFileDialogAc, f))
+               Else
+                   ConDialoghi(Sub() Frm.Btn2NewCa.PerformClick(), SalvaCome(Frm.SaveFileDialogCA, f))
+               End If
+               'il modello copiato con il nome dato, la finestra aperta ed elencata, i file recenti
+               Assert.Equal(IO.File.ReadAllBytes(NomeDefaultFileProgetto), IO.File.ReadAllBytes(f))
+               Dim Finestra As Form = Frm.MdiChildren.Single(Function(c) c.Tag = f)
+               Assert.Equal(f, Frm.ListBoxProgAttivi.SelectedItem)
+               With Global.FENRATRA._2024.My.MySettings.Default
+                   Assert.Contains(f, {.FileRecenti1, .FileRecenti2, .FileRecenti3, .FileRecenti4, .FileRecenti5})
+               End With
+               Finestra.Close()
+           End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData("bcsa")>
+    <InlineData("bcsc")>
+    Public Sub SalvaConNomeApreIlNuovoFile(estensione As String)
+        UI(Sub()
+               Dim Frm As MdiFrmAvvio = Avvia()
+               Dim f As String = NuovoFile(estensione), nuovo As String = NomeNuovo(estensione)
+               ApriFileRecente(f)
+               Dim Vecchia As Form = If(estensione = "bcsa", FrmAcc, FrmCA)
+               Dim Luce As MyText = If(estensione = "bcsa", FrmAcc.MyText1, FrmCA.MyText1)
+               Luce.Testo = "1,75"
+               Frm.Salva.PerformClick()
+               ConDialoghi(Sub() Frm.SalvaConNome.PerformClick(), SalvaCome(If(estensione = "bcsa", Frm.SaveFileDialogAc, Frm.SaveFileDialogCA), nuovo))
+               Dim Nuova As Form = If(estensione = "bcsa", FrmAcc, FrmCA)
+               Assert.NotSame(Vecchia, Nuova)
+               Assert.Equal(nuovo, Nuova.Tag)
+               Luce = If(estensione = "bcsa", FrmAcc.MyText1, FrmCA.MyText1)
+               Assert.Equal("1,75", Luce.Testo)
+               Assert.Contains(nuovo, Frm.ListBoxProgAttivi.Items.Cast(Of String))
+               Nuova.Close()
+               Vecchia.Close()
+           End Sub)
+    End Sub
+
     <Fact>
     Public Sub CambioDiProgettoDallaListaSalvaNelFileGiusto()
         UI(Sub()

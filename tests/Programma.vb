@@ -149,6 +149,14 @@ Module Programma
         Return f
     End Function
 
+    'Risposta a una finestra di salvataggio: il nome del file scritto e il pulsante Salva
+    Public Function SalvaCome(Dialogo As FileDialog, percorso As String) As Action(Of Form)
+        Return Sub(f)
+                   GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Dialogo).Text = percorso
+                   CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Dialogo), Button).PerformClick()
+               End Sub
+    End Function
+
     'Risposta a un messaggio: il pulsante scelto
     Public Function Premi(r As DialogResult) As Action(Of Form)
         Return Sub(f) f.DialogResult = r
