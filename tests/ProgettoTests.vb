@@ -25,10 +25,6 @@ Public Class ProgettoTests
            End Sub)
     End Sub
 
-    Private Function NomeNuovo(estensione As String) As String
-        Return IO.Path.Combine(IO.Path.GetTempPath(), "fenratra_" & Guid.NewGuid.ToString("N") & "." & estensione)
-    End Function
-
     <Theory>
     <InlineData("bcsa")>
     <InlineData("bcsc")>

@@ -53,9 +53,14 @@ Module Programma
         Return Moduli.MdiFrmAvvio
     End Function
 
+    'Nome di un file di progetto che non esiste ancora
+    Public Function NomeNuovo(estensione As String) As String
+        Return IO.Path.Combine(IO.Path.GetTempPath(), "fenratra_" & Guid.NewGuid.ToString("N") & "." & estensione)
+    End Function
+
     'Copia del modello in un nuovo file di progetto
     Public Function NuovoFile(estensione As String) As String
-        Dim f As String = IO.Path.Combine(IO.Path.GetTempPath(), "fenratra_" & Guid.NewGuid.ToString("N") & "." & estensione)
+        Dim f As String = NomeNuovo(estensione)
         IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Settings", "ProgTipo.fenratra"), f)
         Return f
     End Function
