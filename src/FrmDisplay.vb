@@ -84,7 +84,6 @@ Public Class FrmDisplay
     End Sub
     Private Sub CheckBox2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
         ToolStrip5.Enabled = CheckBox2.Checked
-        ToolStrip6.Enabled = CheckBox2.Checked
         TxtSpessoreMarmo.Enabled = CheckBox2.Checked
         Button1.Visible = True
     End Sub

@@ -90,12 +90,15 @@ Public Class StampaTests
                FrmAcc.TabControl1.SelectedIndex = 0
                Try
                    Impostazioni.Default.FrmDisplay_Cordolo = False
+                   Impostazioni.Default.FrmDisplay_Marmo = False
                    ConDialoghi(Sub() FrmAcc.EntityDisplay.PerformClick(),
                                Sub(d)
                                    Dim Disp As FrmDisplay = d
-                                   'senza cordolo la muratura resta modificabile; con la spunta il cordolo torna
+                                   'senza cordolo né marmo la muratura resta modificabile; con la spunta cordolo e marmo tornano
                                    Assert.True(Disp.ToolStrip6.Enabled And Disp.Panel8.Enabled)
-                                   Assert.False(Disp.TxtBcordolo.Enabled)
+                                   Assert.False(Disp.TxtBcordolo.Enabled Or Disp.ToolStrip5.Enabled)
+                                   Disp.CheckBox2.Checked = True
+                                   Assert.True(Disp.ToolStrip5.Enabled And Disp.TxtSpessoreMarmo.Enabled)
                                    Disp.CheckBox1.Checked = True
                                    Assert.True(Disp.ToolStrip1.Enabled And Disp.TxtBcordolo.Enabled And Disp.TxtHcordolo.Enabled)
                                    ConDialoghi(Sub() Disp.ToolStripButton3.PerformClick(),
@@ -117,6 +120,7 @@ Public Class StampaTests
                    Assert.True(rossi > 100)
                Finally
                    Impostazioni.Default.FrmDisplay_CampituraCordolo = "Nessuna"
+                   Impostazioni.Default.FrmDisplay_Marmo = True
                End Try
                FrmAcc.TSsave.Visible = False
                FrmAcc.Close()
