@@ -268,7 +268,7 @@ Public Class FrmCoefSic
                 .Cells(3).Value = "0,60"
             End With
             With DataGridView1.Rows(6)
-                .Cells(0).Value = "Cat. F - Rimesse e parcheggi (autov. P>30kN)"
+                .Cells(0).Value = "Cat. G - Rimesse e parcheggi (autov. P>30kN)"
                 .Cells(1).Value = "0,70"
                 .Cells(2).Value = "0,50"
                 .Cells(3).Value = "0,30"

@@ -188,6 +188,17 @@ Public Class CementoArmatoTests
                Assert.Equal("12,05", FrmCA.MyTextQtSLU.Testo)
                Verifica()
                Assert.Equal(12.05 * 1.5 ^ 2 / 2, FrmCA.MeY, 2)
+               ' con un secondo carico variabile di 1,00 la categoria P>30kN prende ψ1 0,50 e ψ2 0,30
+               ConDialoghi(Sub() FrmCA.TScarichi.PerformClick(),
+                           Sub(d)
+                               Dim a As FrmAnalisi = d
+                               a.MyTextQ1.Testo = "1,00"
+                               a.TSsave.PerformClick()
+                           End Sub)
+               FrmCA.ComboBox2.SelectedIndex = 6
+               Assert.StartsWith("Cat. G", FrmCA.CategEdif)
+               Assert.Equal("8,80", FrmCA.MyTextQtSLEFreq.Testo)
+               Assert.Equal("8,60", FrmCA.MyTextQtSLEquasiP.Testo)
                FrmCA.TSsaveCA.Visible = False
                FrmCA.Close()
            End Sub)

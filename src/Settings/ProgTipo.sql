@@ -199,7 +199,7 @@ INSERT INTO CoefSicCombinazioni (ID, Categoria, X0, X1, X2) VALUES
     (4, 'Cat. D - Ambienti ad uso commerciale . . . . . . . . .', '0,70', '0,70', '0,60'),
     (5, 'Cat. E - Biblioteche, archivi, magaz., amb. industr.', '1,00', '0,90', '0,90'),
     (6, 'Cat. F - Rimesse e parcheggi (autov. P<30kN)', '0,70', '0,60', '0,60'),
-    (7, 'Cat. F - Rimesse e parcheggi (autov. P>30kN)', '0,70', '0,50', '0,30'),
+    (7, 'Cat. G - Rimesse e parcheggi (autov. P>30kN)', '0,70', '0,50', '0,30'),
     (8, 'Cat. H - Coperture accessibili sola manutenzione.', '0,00', '0,00', '0,00'),
     (9, 'Cat. I - Coperture praticabili . . . . . . . . . . . . . . . .', '0,00', '0,00', '0,00'),
     (10, 'Cat. K - Coperture usi speciali (impianti, eliporti) . .', '0,00', '0,00', '0,00'),
