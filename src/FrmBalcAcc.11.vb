@@ -150,6 +150,7 @@ Partial Public Class FrmBalcAcc
         '*** Azzero i parametri delle verifiche già eseguite, perchè
         '*** dipentono dalla combinazione dei carichi
         DatiCalcAcc = False
+        FrecciaMax = 0
 
         'modifico la scritta del risultato della verifica, affinchè
         'risulti visibile che la verifica può essere risolta per.
