@@ -168,7 +168,7 @@ Partial Public Class FrmBalcAcc
                     ' is what goes into FileImgBrush. Each element writes its own temporary file
                     ' name. If the source file is missing, the band is still issued with an empty
                     ' FileImgBrush.
-                    PicTmp.Image = Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineMuratura)
+                    CaricaImmagineTmp(DirFileProg + My.Settings.FrmDisplay_ImmagineMuratura)
                     ImgBrush = "" & DirImage + "tmpMuratura.bmp"
                     PicTmp.Image.Save(ImgBrush, System.Drawing.Imaging.ImageFormat.Bmp)
                 Else
@@ -263,7 +263,7 @@ Partial Public Class FrmBalcAcc
                     Immagine = "" & My.Settings.FrmDisplay_ImmagineCordolo
 
                     If File.Exists(DirFileProg + Immagine) Then
-                        PicTmp.Image = Image.FromFile(DirFileProg + Immagine)
+                        CaricaImmagineTmp(DirFileProg + Immagine)
                         ImgBrush = "" & DirImage & "tmpCordolo.bmp"
                         PicTmp.Image.Save(ImgBrush, System.Drawing.Imaging.ImageFormat.Bmp)
                     Else
@@ -384,7 +384,7 @@ Partial Public Class FrmBalcAcc
                 Immagine = "" & My.Settings.FrmDisplay_ImmagineTrave
 
                 If File.Exists(DirFileProg + Immagine) Then
-                    PicTmp.Image = Image.FromFile(DirFileProg + Immagine)
+                    CaricaImmagineTmp(DirFileProg + Immagine)
                     ImgBrush = "" & DirImage & "tmpTrave.bmp"
                     PicTmp.Image.Save(ImgBrush, System.Drawing.Imaging.ImageFormat.Bmp)
                 Else
@@ -441,7 +441,7 @@ Partial Public Class FrmBalcAcc
                     Immagine = "" & My.Settings.FrmDisplay_ImmagineTavelloni
 
                     If File.Exists(DirFileProg + Immagine) Then
-                        PicTmp.Image = Image.FromFile(DirFileProg + Immagine)
+                        CaricaImmagineTmp(DirFileProg + Immagine)
                         ImgBrush = "" & DirImage + "tmpTavelloni.bmp"
                         PicTmp.Image.Save(ImgBrush, System.Drawing.Imaging.ImageFormat.Bmp)
                     Else
@@ -490,7 +490,7 @@ Partial Public Class FrmBalcAcc
                 Case "Immagine"
 
                     If File.Exists(DirFileProg + My.Settings.FrmDisplay_ImmagineClsRiemp) Then
-                        PicTmp.Image = Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineClsRiemp)
+                        CaricaImmagineTmp(DirFileProg + My.Settings.FrmDisplay_ImmagineClsRiemp)
                         ImgBrush = "" + DirImage + "tmpCls.bmp"
                         PicTmp.Image.Save(ImgBrush, System.Drawing.Imaging.ImageFormat.Bmp)
                     Else
@@ -602,7 +602,7 @@ Partial Public Class FrmBalcAcc
                     Immagine = "" & My.Settings.FrmDisplay_ImmagineMarmo
 
                     If File.Exists(DirFileProg + Immagine) Then
-                        PicTmp.Image = Image.FromFile(DirFileProg + Immagine)
+                        CaricaImmagineTmp(DirFileProg + Immagine)
                         ImgBrush = "" & DirImage & "tmpMarmo.bmp"
                         PicTmp.Image.Save(ImgBrush, System.Drawing.Imaging.ImageFormat.Bmp)
                     Else
@@ -771,6 +771,14 @@ Partial Public Class FrmBalcAcc
         ' Ends the resume-next handling and clears Err before returning.
         On Error GoTo 0
 
+    End Sub
+
+    Private Sub CaricaImmagineTmp(ByVal percorso As String)
+        Dim vecchia As Image = PicTmp.Image
+        Using img As Image = Image.FromFile(percorso)
+            PicTmp.Image = New Bitmap(img)
+        End Using
+        If vecchia IsNot Nothing Then vecchia.Dispose()
     End Sub
 
 End Class
