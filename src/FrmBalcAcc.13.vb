@@ -134,7 +134,7 @@ Partial Public Class FrmBalcAcc
                         ' The chosen image is saved again as a BMP into a fixed file under
                         ' DirImage and passed by path. A missing image sends an empty
                         ' FileImgBrush, and each call overwrites the same file.
-                        PicTmp.Image = Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineMarmo)
+                        CaricaImmagineTmp(DirFileProg + My.Settings.FrmDisplay_ImmagineMarmo)
                         Referenza = DirImage + "tmpMarmo.bmp"
                         PicTmp.Image.Save(Referenza, ImageFormat.Bmp)
                     Else
@@ -190,7 +190,7 @@ Partial Public Class FrmBalcAcc
         Else
             ' With no spacing given, 0.7 m is used so the loops below still get a positive step.
             interasse = 0.7
-            F1 = 190 - Int(190 / interasse) * interasse
+            F1 = 190 - Int(190 / (interasse * 100)) * (interasse * 100)
         End If
         Dim xf As Single
         Dim deltax As Single
@@ -237,7 +237,7 @@ Partial Public Class FrmBalcAcc
                     Select Case My.Settings.FrmDisplay_CampituraTavelloni
                         Case "Immagine"
                             If (File.Exists(DirFileProg + My.Settings.FrmDisplay_ImmagineTavelloni)) Then
-                                PicTmp.Image = Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineTavelloni)
+                                CaricaImmagineTmp(DirFileProg + My.Settings.FrmDisplay_ImmagineTavelloni)
                                 Referenza = DirImage + "tmpTavelloni.bmp"
                                 PicTmp.Image.Save(Referenza, ImageFormat.Bmp)
                             Else
@@ -304,7 +304,7 @@ Partial Public Class FrmBalcAcc
                     ' before each Select.
                     Case "Immagine"
                         If (File.Exists(DirFileProg + My.Settings.FrmDisplay_ImmagineTavelloni)) Then
-                            PicTmp.Image = Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineTavelloni)
+                            CaricaImmagineTmp(DirFileProg + My.Settings.FrmDisplay_ImmagineTavelloni)
                             Referenza = DirImage + "tmpTavelloni.bmp"
                             PicTmp.Image.Save(Referenza, ImageFormat.Bmp)
                         Else
@@ -336,7 +336,7 @@ Partial Public Class FrmBalcAcc
                 Select Case My.Settings.FrmDisplay_CampituraTavelloni
                     Case "Immagine"
                         If (File.Exists(DirFileProg + My.Settings.FrmDisplay_ImmagineTavelloni)) Then
-                            PicTmp.Image = Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineTavelloni)
+                            CaricaImmagineTmp(DirFileProg + My.Settings.FrmDisplay_ImmagineTavelloni)
                             Referenza = DirImage + "tmpTavelloni.bmp"
                             PicTmp.Image.Save(Referenza, ImageFormat.Bmp)
                         Else
@@ -383,7 +383,7 @@ Partial Public Class FrmBalcAcc
                     Select Case My.Settings.FrmDisplay_CampituraClsRiemp
                         Case "Immagine"
                             If (File.Exists(DirFileProg + My.Settings.FrmDisplay_ImmagineClsRiemp)) Then
-                                PicTmp.Image = Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineClsRiemp)
+                                CaricaImmagineTmp(DirFileProg + My.Settings.FrmDisplay_ImmagineClsRiemp)
                                 Referenza = DirImage + "tmpCls.bmp"
                                 PicTmp.Image.Save(Referenza, ImageFormat.Bmp)
                             Else
@@ -443,7 +443,7 @@ Partial Public Class FrmBalcAcc
                 Select Case My.Settings.FrmDisplay_CampituraClsRiemp
                     Case "Immagine"
                         If (File.Exists(DirFileProg + My.Settings.FrmDisplay_ImmagineClsRiemp)) Then
-                            PicTmp.Image = Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineClsRiemp)
+                            CaricaImmagineTmp(DirFileProg + My.Settings.FrmDisplay_ImmagineClsRiemp)
                             Referenza = DirImage + "tmpCls.bmp"
                             PicTmp.Image.Save(Referenza, ImageFormat.Bmp)
                         Else
@@ -473,7 +473,7 @@ Partial Public Class FrmBalcAcc
                 Select Case My.Settings.FrmDisplay_CampituraClsRiemp
                     Case "Immagine"
                         If (File.Exists(DirFileProg + My.Settings.FrmDisplay_ImmagineClsRiemp)) Then
-                            PicTmp.Image = Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineClsRiemp)
+                            CaricaImmagineTmp(DirFileProg + My.Settings.FrmDisplay_ImmagineClsRiemp)
                             Referenza = DirImage + "tmpCls.bmp"
                             PicTmp.Image.Save(Referenza, ImageFormat.Bmp)
                         Else
@@ -521,7 +521,7 @@ Partial Public Class FrmBalcAcc
             Else
                 ' Without a usable spacing the dimension spans the whole slab.
                 ctX(1) = 10
-                ctX(2) = 200 * Scala / 100
+                ctX(2) = 10 + 190 * Scala / 100
             End If
             ctY(2) = ctY(1)
             Specifica = "|x1=" & Format(ctX(1), "0.00") _
@@ -538,7 +538,7 @@ Partial Public Class FrmBalcAcc
                 ctX(2) = ctX(1) + interasse * Scala
             Else
                 ctX(1) = 10
-                ctX(2) = 200 * Scala / 100
+                ctX(2) = 10 + 190 * Scala / 100
             End If
             '
             Specifica = "|x1=" & Format(ctX(1), "0.00") _
