@@ -60,7 +60,7 @@ Partial Public Class FrmBalcAcc
                     Dim Fimg As String
                     ' If the image file is missing, Campitura stays 8 but FileImgBrush is empty.
                     If File.Exists(dirFileProg + My.Settings.FrmDisplay_ImmagineTrave) = True Then
-                        PicTmp.Image = Image.FromFile(dirFileProg + My.Settings.FrmDisplay_ImmagineTrave)
+                        CaricaImmagineTmp(dirFileProg + My.Settings.FrmDisplay_ImmagineTrave)
                         ' Every call overwrites the same temporary bitmap.
                         Fimg = DirImage + "tmpTrave.bmp"
                         PicTmp.Image.Save(Fimg, ImageFormat.Bmp)
@@ -95,7 +95,7 @@ Partial Public Class FrmBalcAcc
                 Case "Immagine"
                     Dim Fimg As String
                     If File.Exists(dirFileProg + My.Settings.FrmDisplay_ImmagineTrave) = True Then
-                        PicTmp.Image = Image.FromFile(dirFileProg + My.Settings.FrmDisplay_ImmagineTrave)
+                        CaricaImmagineTmp(dirFileProg + My.Settings.FrmDisplay_ImmagineTrave)
                         Fimg = DirImage + "tmpTrave.bmp"
                         PicTmp.Image.Save(Fimg, ImageFormat.Bmp)
                     Else
