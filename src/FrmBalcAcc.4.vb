@@ -20,6 +20,7 @@ Partial Public Class FrmBalcAcc
                     Dim bmp As Bitmap = New Bitmap(PicDrawPartic.Width, PicDrawPartic.Height)
                     Dim g As Graphics = Graphics.FromImage(bmp)
                     g.Clear(Color.White)
+                    Dim vecchiaImmagine As Image = PicDrawPartic.Image
                     PicDrawPartic.Image = bmp
 
                     'disegna la sezione in X e Y
@@ -27,6 +28,7 @@ Partial Public Class FrmBalcAcc
                     DisegnaSezioneYY(PicDrawPartic, 0, 0.5 * PicDrawPartic.Height, PicDrawPartic.Width, 0.5 * PicDrawPartic.Height, g)
                     PicDrawPartic.BackgroundImage = bmp
                     g.Dispose()
+                    If vecchiaImmagine IsNot Nothing Then vecchiaImmagine.Dispose()
                 Catch
                 End Try
             End If
@@ -36,10 +38,12 @@ Partial Public Class FrmBalcAcc
                     Dim bmp As Bitmap = New Bitmap(PicDrawDiagrammi.Width, PicDrawDiagrammi.Height)
                     Dim g As Graphics = Graphics.FromImage(bmp)
                     g.Clear(Color.White)
+                    Dim vecchiaImmagine As Image = PicDrawDiagrammi.Image
                     PicDrawDiagrammi.Image = bmp
                     DisegnaDiagrammi(PicDrawDiagrammi, 0, 0, PicDrawDiagrammi.Width, PicDrawDiagrammi.Height, g, "FrmAcc")
                     PicDrawDiagrammi.BackgroundImage = bmp
                     g.Dispose()
+                    If vecchiaImmagine IsNot Nothing Then vecchiaImmagine.Dispose()
                 Catch
                 End Try
             End If
