@@ -43,32 +43,44 @@ Partial Public Class FrmBalcAcc
         ' A brush is built for every material even when its fill is not an image. The fallback
         ' therefore needs auxPic.Image to be set.
         If IO.File.Exists(DirFileProg + My.Settings.FrmDisplay_ImmagineCordolo) Then
-            auxImageCordolo = New TextureBrush(Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineCordolo))
+            Using imgCordolo As Image = Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineCordolo)
+                auxImageCordolo = New TextureBrush(imgCordolo)
+            End Using
         Else
             auxImageCordolo = New TextureBrush(auxPic.Image)
         End If
         If IO.File.Exists(DirFileProg + My.Settings.FrmDisplay_ImmagineMuratura) Then
-            auxImageMuratura = New TextureBrush(Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineMuratura))
+            Using imgMuratura As Image = Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineMuratura)
+                auxImageMuratura = New TextureBrush(imgMuratura)
+            End Using
         Else
             auxImageMuratura = New TextureBrush(auxPic.Image)
         End If
         If IO.File.Exists(DirFileProg + My.Settings.FrmDisplay_ImmagineTrave) Then
-            auxImageTrave = New TextureBrush(Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineTrave))
+            Using imgTrave As Image = Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineTrave)
+                auxImageTrave = New TextureBrush(imgTrave)
+            End Using
         Else
             auxImageTrave = New TextureBrush(auxPic.Image)
         End If
         If IO.File.Exists(DirFileProg + My.Settings.FrmDisplay_ImmagineTavelloni) Then
-            auxImageTavelloni = New TextureBrush(Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineTavelloni))
+            Using imgTavelloni As Image = Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineTavelloni)
+                auxImageTavelloni = New TextureBrush(imgTavelloni)
+            End Using
         Else
             auxImageTavelloni = New TextureBrush(auxPic.Image)
         End If
         If IO.File.Exists(DirFileProg + My.Settings.FrmDisplay_ImmagineClsRiemp) Then
-            auxImageClsRiemp = New TextureBrush(Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineClsRiemp))
+            Using imgClsRiemp As Image = Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineClsRiemp)
+                auxImageClsRiemp = New TextureBrush(imgClsRiemp)
+            End Using
         Else
             auxImageClsRiemp = New TextureBrush(auxPic.Image)
         End If
         If IO.File.Exists(DirFileProg + My.Settings.FrmDisplay_ImmagineMarmo) Then
-            auxImageMarmo = New TextureBrush(Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineMarmo))
+            Using imgMarmo As Image = Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineMarmo)
+                auxImageMarmo = New TextureBrush(imgMarmo)
+            End Using
         Else
             auxImageMarmo = New TextureBrush(auxPic.Image)
         End If
@@ -160,7 +172,7 @@ Partial Public Class FrmBalcAcc
                 xDis = xPic + 0.05 * Ldis
                 yDis = pIn.Y
                 dltaXDis = 0.99 * baseCord * ScalaDis
-                dltaYDis = 0.4 * Hdis - 0.5 * auxH * ScalaDis - 2 * auxBarra * ScalaDis - yDis
+                dltaYDis = yPic + 0.4 * Hdis - 0.5 * auxH * ScalaDis - 2 * auxBarra * ScalaDis - yDis
                 AreaGraf.FillRectangle(auxImageMuratura, xDis, yDis, dltaXDis, dltaYDis)
                 yDis = pIn.Y + dltaYDis + altCord * ScalaDis
                 dltaYDis = pFin.Y - yDis
@@ -170,7 +182,7 @@ Partial Public Class FrmBalcAcc
                 xDis = xPic + 0.05 * Ldis
                 yDis = pIn.Y
                 dltaXDis = 0.99 * baseCord * ScalaDis
-                dltaYDis = 0.4 * Hdis - 0.5 * auxH * ScalaDis - 2 * auxBarra * ScalaDis - yDis
+                dltaYDis = yPic + 0.4 * Hdis - 0.5 * auxH * ScalaDis - 2 * auxBarra * ScalaDis - yDis
                 AreaGraf.FillRectangle(AuxBrushM, xDis, yDis, dltaXDis, dltaYDis)
                 yDis = pIn.Y + dltaYDis + altCord * ScalaDis
                 dltaYDis = pFin.Y - yDis
@@ -239,6 +251,7 @@ Partial Public Class FrmBalcAcc
             dltaXDis = baseCord * ScalaDis - 2 * dltaXDis
             dltaYDis = altCord * ScalaDis - 2 * dltaYDis
             AreaGraf.DrawRectangle(pDisBarra, xDis, yDis, dltaXDis, dltaYDis)   'staffa cordolo
+            pDisBarra.Dispose()
         End If
 
         'TAVELLONI + CLS RIEMPIMENTO
@@ -322,6 +335,7 @@ Partial Public Class FrmBalcAcc
             pFin.X = pIn.X - (0.4 * baseCord * ScalaDis)
             pFin.Y = pIn.Y + (0.5 * altCord * ScalaDis)
             AreaGraf.DrawLine(pDisBarra, pIn, pFin) 'pezzo piegato verso il basso
+            pDisBarra.Dispose()
         End If
 
 
@@ -388,6 +402,8 @@ Partial Public Class FrmBalcAcc
             End If
             pIn.X = pIn.X + (0.3 * dltaXDis)
             AreaGraf.DrawString(testo, fontDis, Brushes.Blue, pIn)
+            pDisBarra.Dispose()
+            fontDis.Dispose()
         End If 'Indica quote
         If My.Settings.FrmDisplay_Legenda = True Then
             pDisBarra = New Pen(Color.Blue, 1)
@@ -398,6 +414,7 @@ Partial Public Class FrmBalcAcc
             AreaGraf.DrawString(testo, fontDis, Brushes.Black, pIn)
 
 
+            fontDis.Dispose()
             fontDis = New Drawing.Font("Arial", 8)
             pIn.X = xPic + 0.05 * Ldis + 0.8 * baseCord * ScalaDis
             pIn.Y = yPic + 0.4 * Hdis + 0.3 * auxH * ScalaDis
@@ -442,7 +459,24 @@ Partial Public Class FrmBalcAcc
                 pIn.Y = pIn.Y - 13
                 AreaGraf.DrawString(testo, fontDis, Brushes.Blue, pIn)
             End If 'indica anche la bb di ancoraggio
+            pDisBarra.Dispose()
+            fontDis.Dispose()
         End If 'legenda
+        pDis.Dispose()
+        pDisCord.Dispose()
+        pDisQ.Dispose()
+        auxImageCordolo.Dispose()
+        auxImageMuratura.Dispose()
+        auxImageTrave.Dispose()
+        auxImageTavelloni.Dispose()
+        auxImageClsRiemp.Dispose()
+        auxImageMarmo.Dispose()
+        AuxBrushC.Dispose()
+        AuxBrushM.Dispose()
+        AuxBrushT.Dispose()
+        AuxBrushTav.Dispose()
+        AuxBrushCRiemp.Dispose()
+        AuxBrushMarmo.Dispose()
     End Sub 'Disegna la sezione
 
 
