@@ -37,8 +37,10 @@ Partial Public Class FrmBalcAcc
             Dim immIn As String = DirFileProg + My.Settings.FrmDisplay_ImmagineCordolo
             Dim imageOriginal As System.Drawing.Image = System.Drawing.Image.FromFile(immIn)
             Dim texture As New TextureBrush(imageOriginal)
+            imageOriginal.Dispose() : texture.Dispose()
         Else
             Dim texture As New TextureBrush(auxPic.Image)
+            texture.Dispose()
             If My.Settings.FrmDisplay_CampituraCordolo = "Immagine" Then
                 My.Settings.FrmDisplay_Cordolo = False
                 My.Settings.FrmDisplay_CampituraCordolo = "Nessuna"
@@ -53,6 +55,7 @@ Partial Public Class FrmBalcAcc
             Dim immIn As String = DirFileProg + My.Settings.FrmDisplay_ImmagineTrave
             Dim imageOriginal As System.Drawing.Image = System.Drawing.Image.FromFile(immIn)
             textureT = New TextureBrush(imageOriginal)
+            imageOriginal.Dispose()
         Else
             textureT = New TextureBrush(auxPic.Image)
             If My.Settings.FrmDisplay_CampituraTrave = "Immagine" Then
@@ -66,6 +69,7 @@ Partial Public Class FrmBalcAcc
             Dim immIn As String = DirFileProg + My.Settings.FrmDisplay_ImmagineTavelloni
             Dim imageOriginal As System.Drawing.Image = System.Drawing.Image.FromFile(immIn)
             textureTav = New TextureBrush(imageOriginal)
+            imageOriginal.Dispose()
         Else
             textureTav = New TextureBrush(auxPic.Image)
             If My.Settings.FrmDisplay_CampituraTavelloni = "Immagine" Then
@@ -79,6 +83,7 @@ Partial Public Class FrmBalcAcc
             Dim immIn As String = DirFileProg + My.Settings.FrmDisplay_ImmagineClsRiemp
             Dim imageOriginal As System.Drawing.Image = System.Drawing.Image.FromFile(immIn)
             textureClsR = New TextureBrush(imageOriginal)
+            imageOriginal.Dispose()
         Else
             textureClsR = New TextureBrush(auxPic.Image)
             If My.Settings.FrmDisplay_CampituraClsRiemp = "Immagine" Then
@@ -92,6 +97,7 @@ Partial Public Class FrmBalcAcc
             Dim immIn As String = DirFileProg + My.Settings.FrmDisplay_ImmagineMarmo
             Dim imageOriginal As System.Drawing.Image = System.Drawing.Image.FromFile(immIn)
             textureMar = New TextureBrush(imageOriginal)
+            imageOriginal.Dispose()
         Else
             textureMar = New TextureBrush(auxPic.Image)
             If My.Settings.FrmDisplay_CampituraMarmo = "Immagine" Then
@@ -238,7 +244,7 @@ Partial Public Class FrmBalcAcc
             ptA2.X = ptA2.X - 3 : ptA2.Y = ptA2.Y - 2
             AreaGraf.DrawLine(quote, ptD, ptA2)
 
-            ptD.X = ptD.X + Lpic : ptD.Y = yPic + yPtd + Hcor * ScalaDis + 0.15 * Hdis - 5
+            ptD.X = xPic + xPtd + Lpic : ptD.Y = yPic + yPtd + Hcor * ScalaDis + 0.15 * Hdis - 5
             ptA2.X = ptD.X : ptA2.Y = ptD.Y + 10
             AreaGraf.DrawLine(BrushDis2, ptD, ptA2)
             ptD.X = ptD.X + 3 : ptD.Y = ptD.Y + 2
@@ -272,6 +278,9 @@ Partial Public Class FrmBalcAcc
             '--->Scrivo Profilo
             AreaGraf.DrawString(scrivi, font, Brushes.Blue, PtA)
         End If
+        textureT.Dispose() : textureTav.Dispose() : textureClsR.Dispose() : textureMar.Dispose()
+        SolidStretcha.Dispose() : SolidTrave.Dispose() : SolidTavelloni.Dispose()
+        SolidClsRiemp.Dispose() : SolidMarmo.Dispose() : SolidVuoto.Dispose()
     End Sub
     Public Sub DisegnaProfilo(xPin As Single, yPin As Single, AreaGraf As Graphics, BrushTrave As Brush)
         Dim b, d, t, s As Single
