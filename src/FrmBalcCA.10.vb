@@ -79,8 +79,9 @@ Partial Public Class FrmBalcCA
             RichTextVerifica.AppendText("Mrd=" & Format(SezT.MrdY, "0.00") & " < Med=" & Format(SezT.Med_y, "0.00") & " Incremento Armatura" & vbCrLf)
 
             ' The sign of Med_y picks the face that gets more bars: a positive moment adds bottom
-            ' bars, any other value adds top bars.
-            If SezT.Med_y > 0 Then
+            ' bars, any other value adds top bars. With ArmForchettoni the bottom bars are always
+            ' increased and then copied to the top face.
+            If SezT.Med_y > 0 OrElse ArmForchettoni Then
 
                 clsVerSez.aumentaFerri(PosizioneFerri.As_inf, OkAsInf, Messaggio)
             Else
@@ -94,6 +95,10 @@ Partial Public Class FrmBalcCA
                 DatiCalcCA = False
                 Exit Sub
             Else
+                If ArmForchettoni Then
+                    SezT.stringaAs_sup = SezT.stringaAs_inf
+                    SezT.As_sup = SezT.As_inf
+                End If
                 RichTextVerifica.AppendText("As=" & Format(SezT.As_inf, "0") & " (" & SezT.stringaAs_inf & ") ; A's= " & Format(SezT.As_sup, "0") & " (" & SezT.stringaAs_sup & ")" & vbCrLf)
             End If
 
@@ -235,7 +240,7 @@ Partial Public Class FrmBalcCA
 
         StrMid = "      | bt(mm) |  s(mm) | Tz(kN) |Mrd(kN·m)| My / Mrdy |f st./passo | Vrd (kN) | Ved / Vrd | Req. Dutt.|" & vbCrLf
 
-        Dim StrAs As String = "As(mmq/" & Format(interTrav, "0") & "cm)"
+        Dim StrAs As String = "A's(mmq/" & Format(interTrav, "0") & "cm)"
         ' The header cell is padded to 22 characters so the columns line up with the data row
         ' below.
         While Len(StrAs) < 22
@@ -244,7 +249,7 @@ Partial Public Class FrmBalcCA
 
         Dim txtstr1 As String = "      |  B(mm) |  H(mm) |My(kN·m)|Descrizione          | " & StrAs & "| "
 
-        StrAs = "A's(mmq/" & Format(interTrav, "0") & "cm)"
+        StrAs = "As(mmq/" & Format(interTrav, "0") & "cm)"
         While Len(StrAs) < 22
             StrAs &= " "
         End While

@@ -50,10 +50,11 @@ Partial Public Class FrmBalcCA
         End If
         ' Each pass adds bars and reruns the N,M domain. The loop ends only when |MrdY| >= |Med_y|
         ' or aumentaFerri reports failure. A positive Med_y adds bottom bars (As_inf); zero or
-        ' negative adds top bars (As_sup).
+        ' negative adds top bars (As_sup). With ArmForchettoni the bottom bars are always
+        ' increased and then copied to the top face.
         Do While Math.Abs(SezRet.MrdY) < Math.Abs(SezRet.Med_y)
             RichTextVerifica.AppendText("Mrd=" & Format(SezRet.MrdY, "0.00") & " < Med=" & Format(SezRet.Med_y, "0.00") & " Incremento Armatura" & vbCrLf)
-            If SezRet.Med_y > 0 Then
+            If SezRet.Med_y > 0 OrElse ArmForchettoni Then
                 ModFENRATRA.clsVerSez.aumentaFerri(SIM_VSCASL20.PosizioneFerri.As_inf, Ok, ErrTxt)
             Else
                 ModFENRATRA.clsVerSez.aumentaFerri(SIM_VSCASL20.PosizioneFerri.As_sup, Ok, ErrTxt)
@@ -62,6 +63,10 @@ Partial Public Class FrmBalcCA
                 RichTextVerifica.AppendText(vbCrLf & "Impossibile Procedere" & vbCrLf & ErrTxt & vbCrLf)
                 DatiCalcCA = False
                 Exit Sub
+            End If
+            If ArmForchettoni Then
+                SezRet.stringaAs_sup = SezRet.stringaAs_inf
+                SezRet.As_sup = SezRet.As_inf
             End If
             RichTextVerifica.AppendText("As=" & Format(SezRet.As_inf, "0") & " (" & SezRet.stringaAs_inf & ") ; A's= " & Format(SezRet.As_sup, "0") & " (" & SezRet.stringaAs_sup & ")" & vbCrLf)
             ' The loop runs on the UI thread. Moving the caret to the end and calling Refresh lets

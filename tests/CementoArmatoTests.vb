@@ -57,6 +57,10 @@ Public Class CementoArmatoTests
                        Assert.True(.AsSup > 1000)
                        Assert.True(.McRdY >= .MeY)
                        Assert.Equal(.AsSup, .SezRet.As_inf)
+                       ' a forchettoni le due facce crescono insieme
+                       .CheckBox2.Checked = True
+                       Verifica()
+                       Assert.Equal(.SezRet.As_inf, .SezRet.As_sup)
                    Else
                        ' Med = 11,65·64/2 = 373 kN·m: i ferri che entrano in 1 m di soletta non bastano
                        Assert.Contains("non entrano altri ferri", .RichTextVerifica.Text)
@@ -85,6 +89,11 @@ Public Class CementoArmatoTests
                    Assert.True(.McRdY >= .MeY)
                    Assert.Contains("As(mmq/50cm)", .RichTextVerifica.Text)
                    Assert.StartsWith("[Verifica]: SLU [Momento  OK ]", .TreeView1.Nodes("Verifica").Text)
+                   ' a forchettoni, con i ferri da aumentare, le due facce crescono insieme
+                   .MyText1.Testo = "3,00"
+                   .CheckBox2.Checked = True
+                   Verifica()
+                   Assert.Equal(.SezT.As_inf, .SezT.As_sup)
                    .TSsaveCA.Visible = False
                    .Close()
                End With
