@@ -26,6 +26,7 @@ Partial Public Class FrmBalcCA
                     ' A zero width or height makes the Bitmap constructor throw; the empty Catch
                     ' then leaves the previous image in place.
                     Dim NewPicture As New Bitmap(PicDrawPartic.Width, PicDrawPartic.Height)
+                    Dim OldPicture As Image = PicDrawPartic.Image
                     Dim GR_Dominio As Graphics = Graphics.FromImage(NewPicture)
                     GR_Dominio.Clear(Color.White)
                     PicDrawPartic.Image = NewPicture
@@ -37,6 +38,7 @@ Partial Public Class FrmBalcCA
 
                     PicDrawPartic.BackgroundImage = NewPicture
                     GR_Dominio.Dispose()
+                    If OldPicture IsNot Nothing Then OldPicture.Dispose()
                 Catch
                 End Try
 
@@ -46,6 +48,7 @@ Partial Public Class FrmBalcCA
             If TabControl1.SelectedIndex = 2 Then
                 Try
                     Dim NewPicture As New Bitmap(PicDrawDiagrammi.Width, PicDrawDiagrammi.Height)
+                    Dim OldPicture As Image = PicDrawDiagrammi.Image
                     Dim GR_Dominio As Graphics = Graphics.FromImage(NewPicture)
                     GR_Dominio.Clear(Color.White)
                     PicDrawDiagrammi.Image = NewPicture
@@ -53,6 +56,7 @@ Partial Public Class FrmBalcCA
 
                     PicDrawDiagrammi.BackgroundImage = NewPicture
                     GR_Dominio.Dispose()
+                    If OldPicture IsNot Nothing Then OldPicture.Dispose()
                 Catch
                 End Try
             End If
