@@ -39,9 +39,9 @@ Partial Public Class FrmBalcCA
         Dim PenR1 As New Pen(Color.Black, 1)
         Dim PenR2 As New Pen(Color.Black, 3)
         Dim PenBlu As New Pen(Color.Blue, 2)
-        Dim auxPen As Pen
+        Dim auxPen As Pen = Nothing
         '
-        Dim pFont As Font
+        Dim pFont As Font = Nothing
         '
         Dim ppStringa As String
         '
@@ -73,37 +73,49 @@ Partial Public Class FrmBalcCA
             ' When the configured image file is absent, the picture box's own image becomes the
             ' texture. Each texture brush is therefore set on both branches before the fills below
             ' use it.
-            pBrushCordolo = New System.Drawing.TextureBrush(System.Drawing.Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineCordolo))
+            Using imgTex As System.Drawing.Image = System.Drawing.Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineCordolo)
+                pBrushCordolo = New System.Drawing.TextureBrush(imgTex)
+            End Using
         Else
             pBrushCordolo = New System.Drawing.TextureBrush(auxPic.Image)
         End If
         '
         If System.IO.File.Exists(DirFileProg + My.Settings.FrmDisplay_ImmagineMuratura) Then
-            pBrushMuratura = New System.Drawing.TextureBrush(System.Drawing.Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineMuratura))
+            Using imgTex As System.Drawing.Image = System.Drawing.Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineMuratura)
+                pBrushMuratura = New System.Drawing.TextureBrush(imgTex)
+            End Using
         Else
             pBrushMuratura = New System.Drawing.TextureBrush(auxPic.Image)
         End If
         '
         If System.IO.File.Exists(DirFileProg + My.Settings.FrmDisplay_ImmagineTrave) Then
-            pBrushTrave = New System.Drawing.TextureBrush(System.Drawing.Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineTrave))
+            Using imgTex As System.Drawing.Image = System.Drawing.Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineTrave)
+                pBrushTrave = New System.Drawing.TextureBrush(imgTex)
+            End Using
         Else
             pBrushTrave = New System.Drawing.TextureBrush(auxPic.Image)
         End If
         '
         If System.IO.File.Exists(DirFileProg + My.Settings.FrmDisplay_ImmagineTavelloni) Then
-            pBrushTavelloni = New System.Drawing.TextureBrush(System.Drawing.Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineTavelloni))
+            Using imgTex As System.Drawing.Image = System.Drawing.Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineTavelloni)
+                pBrushTavelloni = New System.Drawing.TextureBrush(imgTex)
+            End Using
         Else
             pBrushTavelloni = New System.Drawing.TextureBrush(auxPic.Image)
         End If
         '
         If System.IO.File.Exists(DirFileProg + My.Settings.FrmDisplay_ImmagineClsRiemp) Then
-            pBrushClsRip = New System.Drawing.TextureBrush(System.Drawing.Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineClsRiemp))
+            Using imgTex As System.Drawing.Image = System.Drawing.Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineClsRiemp)
+                pBrushClsRip = New System.Drawing.TextureBrush(imgTex)
+            End Using
         Else
             pBrushClsRip = New System.Drawing.TextureBrush(auxPic.Image)
         End If
         '
         If System.IO.File.Exists(DirFileProg + My.Settings.FrmDisplay_ImmagineMarmo) Then
-            pBrushMarmo = New System.Drawing.TextureBrush(System.Drawing.Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineMarmo))
+            Using imgTex As System.Drawing.Image = System.Drawing.Image.FromFile(DirFileProg + My.Settings.FrmDisplay_ImmagineMarmo)
+                pBrushMarmo = New System.Drawing.TextureBrush(imgTex)
+            End Using
         Else
             pBrushMarmo = New System.Drawing.TextureBrush(auxPic.Image)
         End If
@@ -172,7 +184,7 @@ Partial Public Class FrmBalcCA
                 PicRettX = xPic + 0.05 * Ldis
                 PicRettY = PTO1.Y
                 PicRettL = 0.99 * b * ScalaDis
-                PicRettH = 0.4 * Hdis - 0.5 * hCord * ScalaDis - PicRettY
+                PicRettH = yPic + 0.4 * Hdis - 0.5 * hCord * ScalaDis - PicRettY
                 AreaGraf.FillRectangle(pBrushMuratura, PicRettX, PicRettY, PicRettL, PicRettH)
                 PicRettY = PTO1.Y + PicRettH + h * ScalaDis
                 PicRettH = PTO2.Y - PicRettY
@@ -182,7 +194,7 @@ Partial Public Class FrmBalcCA
                 PicRettX = xPic + 0.05 * Ldis
                 PicRettY = PTO1.Y
                 PicRettL = 0.99 * b * ScalaDis
-                PicRettH = 0.4 * Hdis - 0.5 * hCord * ScalaDis - PicRettY
+                PicRettH = yPic + 0.4 * Hdis - 0.5 * hCord * ScalaDis - PicRettY
                 AreaGraf.FillRectangle(SolBrushMuratura, PicRettX, PicRettY, PicRettL, PicRettH)
                 PicRettY = PTO1.Y + PicRettH + h * ScalaDis
                 PicRettH = PTO2.Y - PicRettY
@@ -196,7 +208,7 @@ Partial Public Class FrmBalcCA
                 '
                 PicRettH = (PTO2.Y - PTO1.Y) / 30.0!
                 '
-                For PicRettY = yPic + 0.05 * Hdis To 0.95 * Hdis Step PicRettH
+                For PicRettY = yPic + 0.05 * Hdis To yPic + 0.95 * Hdis Step PicRettH
                     PTO2.Y = PTO1.Y + PicRettH
                     AreaGraf.DrawLine(PenR1, PTO1, PTO2)
                     PTO1.Y = PTO2.Y
@@ -269,6 +281,7 @@ Partial Public Class FrmBalcCA
             AreaGraf.DrawRectangle(auxPen, PicRettX, PicRettY, PicRettL, PicRettH)
         End If
         '
+        If auxPen IsNot Nothing Then auxPen.Dispose()
         auxPen = New Pen(Color.Blue, 0.8 * coeffAFF * ScalaDis)
         '
         If Not ArmForchettoni Then
@@ -382,6 +395,7 @@ Partial Public Class FrmBalcCA
         End If
         '
         If My.Settings.FrmDisplay_DisQuote = True Then
+            auxPen.Dispose()
             auxPen = New Pen(Color.Blue, 1)
             pFont = New Font("Arial", 9)
             '
@@ -404,9 +418,9 @@ Partial Public Class FrmBalcCA
             PTO2.X = PicRettX + bCord * ScalaDis
             PTO2.Y = PicRettY + 0.02 * ScalaDis
             AreaGraf.DrawLine(auxPen, PTO1, PTO2)
-            PTO1.X = PicRettX + 1.01 * bCord * ScalaDis
+            PTO1.X = PicRettX + bCord * ScalaDis + 0.01 * ScalaDis
             PTO1.Y = PicRettY - 0.01 * ScalaDis
-            PTO2.X = PicRettX + 0.99 * bCord * ScalaDis
+            PTO2.X = PicRettX + bCord * ScalaDis - 0.01 * ScalaDis
             PTO2.Y = PicRettY + 0.01 * ScalaDis
             AreaGraf.DrawLine(PenBlu, PTO1, PTO2)
             PicRettL = 40.0!
@@ -467,6 +481,8 @@ Partial Public Class FrmBalcCA
         End If
         '
         If My.Settings.FrmDisplay_Legenda = True Then
+            auxPen.Dispose()
+            If pFont IsNot Nothing Then pFont.Dispose()
             auxPen = New Pen(Color.Blue, 1)
             pFont = New Font("Arial", 12, FontStyle.Bold)
             '
@@ -475,6 +491,7 @@ Partial Public Class FrmBalcCA
             ppStringa = "SEZIONE X"
             AreaGraf.DrawString(ppStringa, pFont, Brushes.Black, PTO1)
             '
+            pFont.Dispose()
             pFont = New Font("Arial", 8)
             ' Each leader is a 0.1 m diagonal, then 100 px across. Its text sits 13 px above the
             ' horizontal part.
@@ -595,6 +612,23 @@ Partial Public Class FrmBalcCA
             AreaGraf.DrawString(ppStringa, pFont, Brushes.Blue, PTO1)
         End If
         '
+        PenR1.Dispose()
+        PenR2.Dispose()
+        PenBlu.Dispose()
+        If auxPen IsNot Nothing Then auxPen.Dispose()
+        If pFont IsNot Nothing Then pFont.Dispose()
+        pBrushCordolo.Dispose()
+        pBrushMuratura.Dispose()
+        pBrushTrave.Dispose()
+        pBrushTavelloni.Dispose()
+        pBrushClsRip.Dispose()
+        pBrushMarmo.Dispose()
+        SolBrushCordolo.Dispose()
+        SolBrushMuratura.Dispose()
+        SolBrushTrave.Dispose()
+        SolBrushTavelloni.Dispose()
+        SolBrushClsRip.Dispose()
+        SolBrushMarmo.Dispose()
     End Sub
 
 #End Region
