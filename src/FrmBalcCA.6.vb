@@ -57,7 +57,9 @@ Partial Public Class FrmBalcCA
         ' which must then be set. An image fill is also reset to "Nessuna", so no texture branch
         ' below ever paints with that fallback brush.
         If System.IO.File.Exists(ModFENRATRA.DirFileProg + My.Settings.FrmDisplay_ImmagineTavelloni) Then
-            BT = New TextureBrush(Image.FromFile(ModFENRATRA.DirFileProg + My.Settings.FrmDisplay_ImmagineTavelloni))
+            Using ImgTav As Image = Image.FromFile(ModFENRATRA.DirFileProg + My.Settings.FrmDisplay_ImmagineTavelloni)
+                BT = New TextureBrush(ImgTav)
+            End Using
         Else
             BT = New TextureBrush(auxPic.Image)
             If My.Settings.FrmDisplay_CampituraTavelloni = "Immagine" Then
@@ -68,7 +70,9 @@ Partial Public Class FrmBalcCA
 
         Dim CT As TextureBrush
         If System.IO.File.Exists(ModFENRATRA.DirFileProg + My.Settings.FrmDisplay_ImmagineClsRiemp) Then
-            CT = New TextureBrush(Image.FromFile(ModFENRATRA.DirFileProg + My.Settings.FrmDisplay_ImmagineClsRiemp))
+            Using ImgCls As Image = Image.FromFile(ModFENRATRA.DirFileProg + My.Settings.FrmDisplay_ImmagineClsRiemp)
+                CT = New TextureBrush(ImgCls)
+            End Using
         Else
             CT = New TextureBrush(auxPic.Image)
             If My.Settings.FrmDisplay_CampituraClsRiemp = "Immagine" Then
@@ -79,7 +83,9 @@ Partial Public Class FrmBalcCA
 
         Dim MT As TextureBrush
         If System.IO.File.Exists(ModFENRATRA.DirFileProg + My.Settings.FrmDisplay_ImmagineMarmo) Then
-            MT = New TextureBrush(Image.FromFile(ModFENRATRA.DirFileProg + My.Settings.FrmDisplay_ImmagineMarmo))
+            Using ImgMarmo As Image = Image.FromFile(ModFENRATRA.DirFileProg + My.Settings.FrmDisplay_ImmagineMarmo)
+                MT = New TextureBrush(ImgMarmo)
+            End Using
         Else
             MT = New TextureBrush(auxPic.Image)
             If My.Settings.FrmDisplay_CampituraMarmo = "Immagine" Then
@@ -182,8 +188,8 @@ Partial Public Class FrmBalcCA
             ' The count must be positive, since the spacing divides by Ns.
             If Ns > 0 Then
                 Lavets = 0.9 * Ldis * ModFENRATRA.ScalaDis / 100 / Ns / LSez
-                xSez = 0.05 * Ldis + 0.5 * Lavets
-                For xDR = xSez To 0.95 * Ldis Step Lavets
+                xSez = xPic + 0.05 * Ldis + 0.5 * Lavets
+                For xDR = xSez To xPic + 0.95 * Ldis Step Lavets
                     AreaGraf.FillEllipse(Brushes.Blue, xDR, ySez, LSez, LSez)
                     AreaGraf.DrawEllipse(penna1, xDR, ySez, LSez, LSez)
                 Next
@@ -202,19 +208,20 @@ Partial Public Class FrmBalcCA
             ySez = yPic + 0.5 * Hdis + hStaffe * ModFENRATRA.ScalaDis - yRiempCLS * ModFENRATRA.ScalaDis - LSez
             If Ns > 0 Then
                 Lavets = 0.9 * Ldis * ModFENRATRA.ScalaDis / 100 / Ns / LSez
-                xSez = 0.05 * Ldis + 0.5 * Lavets
-                For xDR = xSez To 0.95 * Ldis Step Lavets
+                xSez = xPic + 0.05 * Ldis + 0.5 * Lavets
+                For xDR = xSez To xPic + 0.95 * Ldis Step Lavets
                     AreaGraf.FillEllipse(Brushes.Blue, xDR, ySez, LSez, LSez)
                     AreaGraf.DrawEllipse(penna1, xDR, ySez, LSez, LSez)
                 Next
             End If
 
             'DISEGNO DELL'ARMATURA MINIMA TRASV. (SLU)
-            PntA.X = 0.05 * Ldis : PntA.Y = ySez + LSez
-            PntB.X = 0.95 * Ldis : PntB.Y = PntA.Y
+            PntA.X = xPic + 0.05 * Ldis : PntA.Y = ySez + LSez
+            PntB.X = xPic + 0.95 * Ldis : PntB.Y = PntA.Y
 
             puntini = New Pen(Color.Blue, DiamStaffa * ModFENRATRA.ScalaDis)
             AreaGraf.DrawLine(puntini, PntA, PntB)
+            puntini.Dispose()
 
         Else
             'DISEGNO DELLE TAVELLINE D'ALLEGGERIMENTO
@@ -233,8 +240,8 @@ Partial Public Class FrmBalcCA
                 ySez = 0.5 * Hdis + (hStaffe - hriemp) * ModFENRATRA.ScalaDis
                 Select Case My.Settings.FrmDisplay_CampituraTavelloni
                     Case "Immagine" : AreaGraf.FillRectangle(BT, PntA.X, yPic + ySez, PntB.X - PntA.X, HSez)
-                    Case "Colore" : AreaGraf.FillRectangle(SbrushTavell, xPic + xDR, yPic + ySez, PntB.X - PntA.X, HSez)
-                    Case Else : AreaGraf.FillRectangle(Wbrush, xPic + xDR, yPic + ySez, PntB.X - PntA.X, HSez)
+                    Case "Colore" : AreaGraf.FillRectangle(SbrushTavell, PntA.X, yPic + ySez, PntB.X - PntA.X, HSez)
+                    Case Else : AreaGraf.FillRectangle(Wbrush, PntA.X, yPic + ySez, PntB.X - PntA.X, HSez)
                 End Select
 
                 ' Rib bars are drawn in the rib to the right of each block, starting at PntB.X.
@@ -298,7 +305,7 @@ Partial Public Class FrmBalcCA
             ' ySez is the bottom face relative to yPic. The spacing dimension goes 0.2·Hdis below
             ' it and the width dimensions 0.1·Hdis below it.
             ySez = 0.5 * Hdis + hStaffe * ModFENRATRA.ScalaDis
-            puntini = New Pen(Color.Blue, 1)
+            puntini.Dispose() : puntini = New Pen(Color.Blue, 1)
             Fnt = New Font("Arial", 8)
 
             If SolettaPiena Then
@@ -400,7 +407,8 @@ Partial Public Class FrmBalcCA
 
         If My.Settings.FrmDisplay_Legenda Then
             'DISEGNO DELLE LEGENDE
-            puntini = New Pen(Color.Blue, 1)
+            puntini.Dispose() : puntini = New Pen(Color.Blue, 1)
+            If Fnt IsNot Nothing Then Fnt.Dispose()
             Fnt = New Font("Arial", 12, FontStyle.Bold)
             PntA.X = xPic + 0.4 * Ldis : PntA.Y = yPic + 0.15 * Hdis
             stringa = "SEZIONE Y"
@@ -417,7 +425,7 @@ Partial Public Class FrmBalcCA
             PntA.X = PntB.X : PntA.Y = PntB.Y
             PntB.X = PntA.X + 100 : PntB.Y = PntA.Y
             AreaGraf.DrawLine(puntini, PntA, PntB)
-            Fnt = New Font("Arial", 8)
+            Fnt.Dispose() : Fnt = New Font("Arial", 8)
             PntA.Y = PntA.Y + -13
             ' An empty bar string shows "??" on yellow.
             If strAsSup = "" Then
@@ -460,7 +468,7 @@ Partial Public Class FrmBalcCA
             PntA.X = PntB.X : PntA.Y = PntB.Y
             PntB.X = PntA.X + 100 : PntB.Y = PntA.Y
             AreaGraf.DrawLine(puntini, PntA, PntB)
-            Fnt = New Font("Arial", 8)
+            Fnt.Dispose() : Fnt = New Font("Arial", 8)
             PntA.Y = PntA.Y + -13
             ' Pstaffe is in mm, so dividing by 10 gives cm; 200 mm prints as "20cm.".
             stringa = "Rip. 1" & "ø" & FormatNumber(Dstaffe, "0") & " / " & FormatNumber(Pstaffe / 10, "0") & "cm."
@@ -476,7 +484,7 @@ Partial Public Class FrmBalcCA
             PntA.X = PntB.X : PntA.Y = PntB.Y
             PntB.X = PntA.X + 100 : PntB.Y = PntA.Y
             AreaGraf.DrawLine(puntini, PntA, PntB)
-            Fnt = New Font("Arial", 8)
+            Fnt.Dispose() : Fnt = New Font("Arial", 8)
             PntA.Y = PntA.Y + -13
             If strAsInf = "" Then
                 stringa = "A's = ??"
@@ -507,6 +515,11 @@ Partial Public Class FrmBalcCA
             AreaGraf.DrawString(stringa, Fnt, Brushes.Blue, PntA)
 
         End If
+
+        BT.Dispose() : CT.Dispose() : MT.Dispose()
+        SbrushTavell.Dispose() : SbrushCLS.Dispose() : SbrushMarmo.Dispose() : Wbrush.Dispose()
+        penna1.Dispose() : penna3.Dispose() : pennaS.Dispose() : puntini.Dispose()
+        If Fnt IsNot Nothing Then Fnt.Dispose()
 
     End Sub
 End Class
