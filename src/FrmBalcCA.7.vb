@@ -120,169 +120,172 @@ Partial Public Class FrmBalcCA
         Dim campo As String
 
         If ApriConnessione(MsgErr) Then
-            'Tabella Balcone
-            strSql = "SELECT * FROM BalconeCementoArmato"
-            cmd = New OleDb.OleDbCommand(strSql, cnn)
-            rec = cmd.ExecuteReader
-            rec.Read()
-            ' Each IsNumeric guard leaves the variable at its previous value when the field is
-            ' null or not numeric, rather than resetting it.
-            If IsNumeric(rec("lBalc").ToString) Then lBalc = rec("lBalc").ToString
-            If IsNumeric(rec("hBalc").ToString) Then hBalc = rec("hBalc").ToString
-            SolettaPiena = rec("SolettaPiena").ToString
-            If IsNumeric(rec("hPign").ToString) Then hPign = rec("hPign").ToString
-            If IsNumeric(rec("bPign").ToString) Then bPign = rec("bPign").ToString
-            If IsNumeric(rec("bTrav").ToString) Then bTrav = rec("bTrav").ToString
-            'interasse travetti
-            interTrav = bTrav + bPign
-            If IsNumeric(rec("hCald").ToString) Then hCald = rec("hCald").ToString
-            ArmForchettoni = rec("ArmForchettoni").ToString
-            ClasseCls = rec("ClasseCls").ToString
-            If IsNumeric(rec("Rck").ToString) Then Rck = rec("Rck").ToString
-            If IsNumeric(rec("Fck").ToString) Then Fck = rec("Fck").ToString
-            If IsNumeric(rec("gammaC").ToString) Then gammaC = rec("gammaC").ToString
-            If IsNumeric(rec("alfaCC").ToString) Then alfaCC = rec("alfaCC").ToString
-            If IsNumeric(rec("Fcm").ToString) Then Fcm = rec("Fcm").ToString
-            If IsNumeric(rec("Fctm").ToString) Then Fctm = rec("Fctm").ToString
-            If IsNumeric(rec("Fctk05").ToString) Then Fctk05 = rec("Fctk05").ToString
-            If IsNumeric(rec("Fctk95").ToString) Then Fctk95 = rec("Fctk95").ToString
-            If IsNumeric(rec("Ec").ToString) Then Ec = rec("Ec").ToString
-            If IsNumeric(rec("eps_c2").ToString) Then eps_c2 = rec("eps_c2").ToString
-            If IsNumeric(rec("eps_cu").ToString) Then eps_cu = rec("eps_cu").ToString
-            If IsNumeric(rec("Fcd").ToString) Then Fcd = rec("Fcd").ToString
-            If IsNumeric(rec("Fctd").ToString) Then Fctd = rec("Fctd").ToString
-            ClasseAcciaio = rec("ClasseAcciaio").ToString
-            ' An empty steel class falls back to "B450C" before Fyk is read, so the check in
-            ' ControllaStatoProgetto then depends only on Fyk.
-            If ClasseAcciaio = "" Then ClasseAcciaio = "B450C"
-            If IsNumeric(rec("Fyk").ToString) Then Fyk = rec("Fyk").ToString
-            If IsNumeric(rec("gammaS").ToString) Then gammaS = rec("gammaS").ToString
-            If IsNumeric(rec("Fyd").ToString) Then Fyd = rec("Fyd").ToString
-            If IsNumeric(rec("Es").ToString) Then Es = rec("Es").ToString
-            If IsNumeric(rec("eps_yd").ToString) Then eps_yd = rec("eps_yd").ToString
-            If IsNumeric(rec("eps_ud").ToString) Then eps_ud = rec("eps_ud").ToString
-            If IsNumeric(rec("Coprif").ToString) Then Coprif = rec("Coprif").ToString
-            controllaDuttilità = rec("controllaDuttilità").ToString
-            CategEdif = rec("CategoriaEdificio").ToString
-            DatiCalcCA = rec("DatiCalc").ToString
-            If IsNumeric(rec("DatiFer").ToString) Then DatiFer = rec("DatiFer").ToString
-            If IsNumeric(rec("QtSLU").ToString) Then QtSLU = rec("QtSLU").ToString
-            If IsNumeric(rec("QtSLE_Freq").ToString) Then QtSLE_Freq = rec("QtSLE_Freq").ToString
-            If IsNumeric(rec("QtSLE_QuasiP").ToString) Then QtSLE_QuasiP = rec("QtSLE_QuasiP").ToString
-            If IsNumeric(rec("MeY").ToString) Then MeY = rec("MeY").ToString
-            If IsNumeric(rec("MeY_Freq").ToString) Then MeY_Freq = rec("MeY_Freq").ToString
-            If IsNumeric(rec("MeY_QuasiP").ToString) Then MeY_QuasiP = rec("MeY_QuasiP").ToString
-            If IsNumeric(rec("TagY").ToString) Then TagY = rec("TagY").ToString
-            If IsNumeric(rec("McRdY").ToString) Then McRdY = rec("McRdY").ToString
-            If IsNumeric(rec("VcRdY").ToString) Then VcRdY = rec("VcRdY").ToString
-            If IsNumeric(rec("AsInf").ToString) Then AsInf = rec("Asinf").ToString
-            strAsInf = rec("strAsInf").ToString
-            If IsNumeric(rec("AsSup").ToString) Then AsSup = rec("AsSup").ToString
-            strAsSup = rec("strAsSup").ToString
-            If IsNumeric(rec("Dstaffe").ToString) Then Dstaffe = rec("Dstaffe").ToString
-            If IsNumeric(rec("Pstaffe").ToString) Then Pstaffe = rec("Pstaffe").ToString
-            If IsNumeric(rec("epsFreq").ToString) Then epsFreq = rec("epsFreq").ToString
-            If IsNumeric(rec("DsmFreq").ToString) Then DsmFreq = rec("DsmFreq").ToString
-            If IsNumeric(rec("WkFreq").ToString) Then WkFreq = rec("WkFreq").ToString
-            If IsNumeric(rec("epsQuasiP").ToString) Then epsQuasiP = rec("epsQuasiP").ToString
-            If IsNumeric(rec("DsmQuasiP").ToString) Then DsmQuasiP = rec("DsmQuasiP").ToString
-            If IsNumeric(rec("WkQuasiP").ToString) Then WkQuasiP = rec("WkQuasiP").ToString
-            If IsNumeric(rec("minNFer").ToString) Then minNFer = rec("minNFer").ToString
-            If IsNumeric(rec("minDFer").ToString) Then minDFer = rec("minDFer").ToString
-            If IsNumeric(rec("maxDFer").ToString) Then maxDFer = rec("maxDFer").ToString
-            If IsNumeric(rec("minFRip").ToString) Then minFRip = rec("minFRip").ToString
-            If IsNumeric(rec("maxFRip").ToString) Then maxFRip = rec("maxFRip").ToString
-            If IsNumeric(rec("minPRip").ToString) Then minPRip = rec("minPRip").ToString
-            If IsNumeric(rec("maxPRip").ToString) Then maxPRip = rec("maxPRip").ToString
-            rec.Close()
+            Try
+                'Tabella Balcone
+                strSql = "SELECT * FROM BalconeCementoArmato"
+                cmd = New OleDb.OleDbCommand(strSql, cnn)
+                rec = cmd.ExecuteReader
+                rec.Read()
+                ' Each IsNumeric guard leaves the variable at its previous value when the field is
+                ' null or not numeric, rather than resetting it.
+                If IsNumeric(rec("lBalc").ToString) Then lBalc = rec("lBalc").ToString
+                If IsNumeric(rec("hBalc").ToString) Then hBalc = rec("hBalc").ToString
+                SolettaPiena = rec("SolettaPiena").ToString
+                If IsNumeric(rec("hPign").ToString) Then hPign = rec("hPign").ToString
+                If IsNumeric(rec("bPign").ToString) Then bPign = rec("bPign").ToString
+                If IsNumeric(rec("bTrav").ToString) Then bTrav = rec("bTrav").ToString
+                'interasse travetti
+                interTrav = bTrav + bPign
+                If IsNumeric(rec("hCald").ToString) Then hCald = rec("hCald").ToString
+                ArmForchettoni = rec("ArmForchettoni").ToString
+                ClasseCls = rec("ClasseCls").ToString
+                If IsNumeric(rec("Rck").ToString) Then Rck = rec("Rck").ToString
+                If IsNumeric(rec("Fck").ToString) Then Fck = rec("Fck").ToString
+                If IsNumeric(rec("gammaC").ToString) Then gammaC = rec("gammaC").ToString
+                If IsNumeric(rec("alfaCC").ToString) Then alfaCC = rec("alfaCC").ToString
+                If IsNumeric(rec("Fcm").ToString) Then Fcm = rec("Fcm").ToString
+                If IsNumeric(rec("Fctm").ToString) Then Fctm = rec("Fctm").ToString
+                If IsNumeric(rec("Fctk05").ToString) Then Fctk05 = rec("Fctk05").ToString
+                If IsNumeric(rec("Fctk95").ToString) Then Fctk95 = rec("Fctk95").ToString
+                If IsNumeric(rec("Ec").ToString) Then Ec = rec("Ec").ToString
+                If IsNumeric(rec("eps_c2").ToString) Then eps_c2 = rec("eps_c2").ToString
+                If IsNumeric(rec("eps_cu").ToString) Then eps_cu = rec("eps_cu").ToString
+                If IsNumeric(rec("Fcd").ToString) Then Fcd = rec("Fcd").ToString
+                If IsNumeric(rec("Fctd").ToString) Then Fctd = rec("Fctd").ToString
+                ClasseAcciaio = rec("ClasseAcciaio").ToString
+                ' An empty steel class falls back to "B450C" before Fyk is read, so the check in
+                ' ControllaStatoProgetto then depends only on Fyk.
+                If ClasseAcciaio = "" Then ClasseAcciaio = "B450C"
+                If IsNumeric(rec("Fyk").ToString) Then Fyk = rec("Fyk").ToString
+                If IsNumeric(rec("gammaS").ToString) Then gammaS = rec("gammaS").ToString
+                If IsNumeric(rec("Fyd").ToString) Then Fyd = rec("Fyd").ToString
+                If IsNumeric(rec("Es").ToString) Then Es = rec("Es").ToString
+                If IsNumeric(rec("eps_yd").ToString) Then eps_yd = rec("eps_yd").ToString
+                If IsNumeric(rec("eps_ud").ToString) Then eps_ud = rec("eps_ud").ToString
+                If IsNumeric(rec("Coprif").ToString) Then Coprif = rec("Coprif").ToString
+                controllaDuttilità = rec("controllaDuttilità").ToString
+                CategEdif = rec("CategoriaEdificio").ToString
+                DatiCalcCA = rec("DatiCalc").ToString
+                If IsNumeric(rec("DatiFer").ToString) Then DatiFer = rec("DatiFer").ToString
+                If IsNumeric(rec("QtSLU").ToString) Then QtSLU = rec("QtSLU").ToString
+                If IsNumeric(rec("QtSLE_Freq").ToString) Then QtSLE_Freq = rec("QtSLE_Freq").ToString
+                If IsNumeric(rec("QtSLE_QuasiP").ToString) Then QtSLE_QuasiP = rec("QtSLE_QuasiP").ToString
+                If IsNumeric(rec("MeY").ToString) Then MeY = rec("MeY").ToString
+                If IsNumeric(rec("MeY_Freq").ToString) Then MeY_Freq = rec("MeY_Freq").ToString
+                If IsNumeric(rec("MeY_QuasiP").ToString) Then MeY_QuasiP = rec("MeY_QuasiP").ToString
+                If IsNumeric(rec("TagY").ToString) Then TagY = rec("TagY").ToString
+                If IsNumeric(rec("McRdY").ToString) Then McRdY = rec("McRdY").ToString
+                If IsNumeric(rec("VcRdY").ToString) Then VcRdY = rec("VcRdY").ToString
+                If IsNumeric(rec("AsInf").ToString) Then AsInf = rec("Asinf").ToString
+                strAsInf = rec("strAsInf").ToString
+                If IsNumeric(rec("AsSup").ToString) Then AsSup = rec("AsSup").ToString
+                strAsSup = rec("strAsSup").ToString
+                If IsNumeric(rec("Dstaffe").ToString) Then Dstaffe = rec("Dstaffe").ToString
+                If IsNumeric(rec("Pstaffe").ToString) Then Pstaffe = rec("Pstaffe").ToString
+                If IsNumeric(rec("epsFreq").ToString) Then epsFreq = rec("epsFreq").ToString
+                If IsNumeric(rec("DsmFreq").ToString) Then DsmFreq = rec("DsmFreq").ToString
+                If IsNumeric(rec("WkFreq").ToString) Then WkFreq = rec("WkFreq").ToString
+                If IsNumeric(rec("epsQuasiP").ToString) Then epsQuasiP = rec("epsQuasiP").ToString
+                If IsNumeric(rec("DsmQuasiP").ToString) Then DsmQuasiP = rec("DsmQuasiP").ToString
+                If IsNumeric(rec("WkQuasiP").ToString) Then WkQuasiP = rec("WkQuasiP").ToString
+                If IsNumeric(rec("minNFer").ToString) Then minNFer = rec("minNFer").ToString
+                If IsNumeric(rec("minDFer").ToString) Then minDFer = rec("minDFer").ToString
+                If IsNumeric(rec("maxDFer").ToString) Then maxDFer = rec("maxDFer").ToString
+                If IsNumeric(rec("minFRip").ToString) Then minFRip = rec("minFRip").ToString
+                If IsNumeric(rec("maxFRip").ToString) Then maxFRip = rec("maxFRip").ToString
+                If IsNumeric(rec("minPRip").ToString) Then minPRip = rec("minPRip").ToString
+                If IsNumeric(rec("maxPRip").ToString) Then maxPRip = rec("maxPRip").ToString
+                rec.Close()
 
-            ' Tabella Carichi
-            strSql = "SELECT * FROM Carichi"
-            cmd = New OleDb.OleDbCommand(strSql, cnn)
-            rec = cmd.ExecuteReader
-            rec.Read()
+                ' Tabella Carichi
+                strSql = "SELECT * FROM Carichi"
+                cmd = New OleDb.OleDbCommand(strSql, cnn)
+                rec = cmd.ExecuteReader
+                rec.Read()
 
-            'TESTATA
-            campo = "G1"
-            If IsNumeric(rec(campo).ToString) Then G1 = rec(campo).ToString
-            For n = 1 To 13
-                ' Str puts a leading space before a positive number (Str(3) gives " 3"), so Trim
-                ' is needed to build column names such as "descrPNS3".
-                campo = "descrPNS" & Trim(Str(n))
-                descrPNS(n) = rec(campo).ToString
-                campo = "PNS" & Trim(Str(n)) : If IsNumeric(rec(campo).ToString) Then PNS(n) = rec(campo).ToString
-            Next n
-            campo = "G2"
-            If IsNumeric(rec(campo).ToString) Then G2 = rec(campo).ToString
+                'TESTATA
+                campo = "G1"
+                If IsNumeric(rec(campo).ToString) Then G1 = rec(campo).ToString
+                For n = 1 To 13
+                    ' Str puts a leading space before a positive number (Str(3) gives " 3"), so Trim
+                    ' is needed to build column names such as "descrPNS3".
+                    campo = "descrPNS" & Trim(Str(n))
+                    descrPNS(n) = rec(campo).ToString
+                    campo = "PNS" & Trim(Str(n)) : If IsNumeric(rec(campo).ToString) Then PNS(n) = rec(campo).ToString
+                Next n
+                campo = "G2"
+                If IsNumeric(rec(campo).ToString) Then G2 = rec(campo).ToString
 
-            For n = 1 To 5
-                campo = "descrVLD" & Trim(Str(n))
-                descrVLD(n) = rec(campo).ToString
-                campo = "VLD" & Trim(Str(n)) : If IsNumeric(rec(campo).ToString) Then VLD(n) = rec(campo).ToString
-            Next n
-            If IsNumeric(rec("Q1").ToString) Then Q1 = rec("Q1").ToString
-            If IsNumeric(rec("Q21").ToString) Then Q21 = rec("Q21").ToString
-            If IsNumeric(rec("Q22").ToString) Then Q22 = rec("Q22").ToString
-            descrVMD = rec("descrVMD").ToString
-            CarNeve = rec("CarNeve").ToString
-            If IsNumeric(rec("Zona").ToString) Then Zona = rec("Zona").ToString
-            If IsNumeric(rec("Hslm").ToString) Then Hslm = rec("Hslm").ToString
-            If IsNumeric(rec("Ce").ToString) Then Ce = rec("Ce").ToString
-            If IsNumeric(rec("Ct").ToString) Then Ct = rec("Ct").ToString
-            ' The column "m" is stored in miu.
-            If IsNumeric(rec("m").ToString) Then miu = rec("m").ToString
-            strQsk = rec("strQsk").ToString
-            If IsNumeric(rec("Qsk").ToString) Then Qsk = rec("Qsk").ToString
-            strQs = rec("strQs").ToString
-            If IsNumeric(rec("Q3").ToString) Then Q3 = rec("Q3").ToString
-            rec.Close()
+                For n = 1 To 5
+                    campo = "descrVLD" & Trim(Str(n))
+                    descrVLD(n) = rec(campo).ToString
+                    campo = "VLD" & Trim(Str(n)) : If IsNumeric(rec(campo).ToString) Then VLD(n) = rec(campo).ToString
+                Next n
+                If IsNumeric(rec("Q1").ToString) Then Q1 = rec("Q1").ToString
+                If IsNumeric(rec("Q21").ToString) Then Q21 = rec("Q21").ToString
+                If IsNumeric(rec("Q22").ToString) Then Q22 = rec("Q22").ToString
+                descrVMD = rec("descrVMD").ToString
+                CarNeve = rec("CarNeve").ToString
+                If IsNumeric(rec("Zona").ToString) Then Zona = rec("Zona").ToString
+                If IsNumeric(rec("Hslm").ToString) Then Hslm = rec("Hslm").ToString
+                If IsNumeric(rec("Ce").ToString) Then Ce = rec("Ce").ToString
+                If IsNumeric(rec("Ct").ToString) Then Ct = rec("Ct").ToString
+                ' The column "m" is stored in miu.
+                If IsNumeric(rec("m").ToString) Then miu = rec("m").ToString
+                strQsk = rec("strQsk").ToString
+                If IsNumeric(rec("Qsk").ToString) Then Qsk = rec("Qsk").ToString
+                strQs = rec("strQs").ToString
+                If IsNumeric(rec("Q3").ToString) Then Q3 = rec("Q3").ToString
+                rec.Close()
 
-            'Tabella Sicurezza Azioni
-            strSql = "SELECT * FROM CoefSicAzioni"
-            cmd = New OleDb.OleDbCommand(strSql, cnn)
-            rec = cmd.ExecuteReader
-            rec.Read()
-            If IsNumeric(rec("GammaM").ToString) Then GammaM = rec("GammaM").ToString
-            If IsNumeric(rec("GammaG1").ToString) Then GammaG1 = rec("GammaG1").ToString
-            If IsNumeric(rec("GammaG2").ToString) Then GammaG2 = rec("GammaG2").ToString
-            If IsNumeric(rec("GammaQ").ToString) Then GammaQ = rec("GammaQ").ToString
-            rec.Close()
+                'Tabella Sicurezza Azioni
+                strSql = "SELECT * FROM CoefSicAzioni"
+                cmd = New OleDb.OleDbCommand(strSql, cnn)
+                rec = cmd.ExecuteReader
+                rec.Read()
+                If IsNumeric(rec("GammaM").ToString) Then GammaM = rec("GammaM").ToString
+                If IsNumeric(rec("GammaG1").ToString) Then GammaG1 = rec("GammaG1").ToString
+                If IsNumeric(rec("GammaG2").ToString) Then GammaG2 = rec("GammaG2").ToString
+                If IsNumeric(rec("GammaQ").ToString) Then GammaQ = rec("GammaQ").ToString
+                rec.Close()
 
-            'Tabella Coeff. Combinazioni Carichi
-            strSql = "SELECT * FROM CoefSicCombinazioni"
-            cmd = New OleDb.OleDbCommand(strSql, cnn)
-            rec = cmd.ExecuteReader()
-            n = 0
-            ' Index 0 is never filled; rows land at 1..n, so after an empty table the arrays hold
-            ' only element 0.
-            ReDim Categ(n), X0i(n), X1i(n), X2i(n)
-            ' Every row of this table is read, while the other tables contribute only their first
-            ' row.
-            Do While rec.Read
-                n = n + 1
-                ReDim Preserve Categ(n), X0i(n), X1i(n), X2i(n)
-                Categ(n) = rec("Categoria").ToString
-                If IsNumeric(rec("X0").ToString) Then X0i(n) = rec("X0").ToString
-                If IsNumeric(rec("X1").ToString) Then X1i(n) = rec("X1").ToString
-                If IsNumeric(rec("X2").ToString) Then X2i(n) = rec("X2").ToString
-            Loop
-            rec.Close()
+                'Tabella Coeff. Combinazioni Carichi
+                strSql = "SELECT * FROM CoefSicCombinazioni"
+                cmd = New OleDb.OleDbCommand(strSql, cnn)
+                rec = cmd.ExecuteReader()
+                n = 0
+                ' Index 0 is never filled; rows land at 1..n, so after an empty table the arrays hold
+                ' only element 0.
+                ReDim Categ(n), X0i(n), X1i(n), X2i(n)
+                ' Every row of this table is read, while the other tables contribute only their first
+                ' row.
+                Do While rec.Read
+                    n = n + 1
+                    ReDim Preserve Categ(n), X0i(n), X1i(n), X2i(n)
+                    Categ(n) = rec("Categoria").ToString
+                    If IsNumeric(rec("X0").ToString) Then X0i(n) = rec("X0").ToString
+                    If IsNumeric(rec("X1").ToString) Then X1i(n) = rec("X1").ToString
+                    If IsNumeric(rec("X2").ToString) Then X2i(n) = rec("X2").ToString
+                Loop
+                rec.Close()
 
-            'Tabella Coefficienti SLE
-            strSql = "SELECT * FROM CoefSicSLE"
-            cmd = New OleDb.OleDbCommand(strSql, cnn)
-            rec = cmd.ExecuteReader
-            rec.Read()
-            CondizAmb = rec("CondizAmb").ToString
-            If IsNumeric(rec("kT").ToString) Then kT = rec("kT").ToString
-            If IsNumeric(rec("k1").ToString) Then k1 = rec("k1").ToString
-            If IsNumeric(rec("k2").ToString) Then k2 = rec("k2").ToString
-            If IsNumeric(rec("k3").ToString) Then k3 = rec("k3").ToString
-            If IsNumeric(rec("k4").ToString) Then k4 = rec("k4").ToString
-            If IsNumeric(rec("WlimFreq").ToString) Then WlimFreq = rec("WlimFreq").ToString
-            If IsNumeric(rec("WlimQuasiP").ToString) Then WlimQuasiP = rec("WlimQuasiP").ToString
-            rec.Close()
-            cnn.Close()
+                'Tabella Coefficienti SLE
+                strSql = "SELECT * FROM CoefSicSLE"
+                cmd = New OleDb.OleDbCommand(strSql, cnn)
+                rec = cmd.ExecuteReader
+                rec.Read()
+                CondizAmb = rec("CondizAmb").ToString
+                If IsNumeric(rec("kT").ToString) Then kT = rec("kT").ToString
+                If IsNumeric(rec("k1").ToString) Then k1 = rec("k1").ToString
+                If IsNumeric(rec("k2").ToString) Then k2 = rec("k2").ToString
+                If IsNumeric(rec("k3").ToString) Then k3 = rec("k3").ToString
+                If IsNumeric(rec("k4").ToString) Then k4 = rec("k4").ToString
+                If IsNumeric(rec("WlimFreq").ToString) Then WlimFreq = rec("WlimFreq").ToString
+                If IsNumeric(rec("WlimQuasiP").ToString) Then WlimQuasiP = rec("WlimQuasiP").ToString
+            Finally
+                If rec IsNot Nothing Then rec.Close()
+                cnn.Close()
+            End Try
 
         Else
             ' On a failed open, nothing is read and every project variable keeps its current
