@@ -105,27 +105,29 @@ Partial Public Class FrmBalcCA
         Next
     End Sub
     ''' <summary>
-    ''' Same scheme as the ultimate combination but with unfactored permanent loads and frequent
-    ''' coefficients.
+    ''' Unfactored permanent loads; the leading load takes its frequent coefficient and the
+    ''' others their quasi-permanent coefficient.
     ''' </summary>
     Public Sub Determ_QtotSLE_Freq()
         Dim i, j As Integer
 
-        Determ_Qk_Combinaz("SLE_Freq")
+        Determ_Qk_Combinaz("SLE_QuasiP")
         ReDim Qtot(nCombinaz)
         For i = 1 To nCombinaz
             Qtot(i) = G1 + G2
             For j = 1 To nCombinaz
-                If j = i Then
-                    Qtot(i) = Qtot(i) + Qk(j)
-                Else
+                If j <> i Then
                     Qtot(i) = Qtot(i) + CoefQk(j) * Qk(j)
                 End If
             Next
         Next
+        Determ_Qk_Combinaz("SLE_Freq")
+        For i = 1 To nCombinaz
+            Qtot(i) = Qtot(i) + CoefQk(i) * Qk(i)
+        Next
     End Sub
     ''' <summary>
-    ''' Same scheme with quasi-permanent coefficients.
+    ''' Unfactored permanent loads, every variable load scaled by its quasi-permanent coefficient.
     ''' </summary>
     Public Sub Determ_QtotSLE_QuasiP()
         Dim i, j As Integer
@@ -135,11 +137,7 @@ Partial Public Class FrmBalcCA
         For i = 1 To nCombinaz
             Qtot(i) = G1 + G2
             For j = 1 To nCombinaz
-                If j = i Then
-                    Qtot(i) = Qtot(i) + Qk(j)
-                Else
-                    Qtot(i) = Qtot(i) + CoefQk(j) * Qk(j)
-                End If
+                Qtot(i) = Qtot(i) + CoefQk(j) * Qk(j)
             Next
         Next
     End Sub

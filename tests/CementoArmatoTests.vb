@@ -206,8 +206,9 @@ Public Class CementoArmatoTests
                            End Sub)
                FrmCA.ComboBox2.SelectedIndex = 6
                Assert.StartsWith("Cat. G", FrmCA.CategEdif)
-               Assert.Equal("8,80", FrmCA.MyTextQtSLEFreq.Testo)
-               Assert.Equal("8,60", FrmCA.MyTextQtSLEquasiP.Testo)
+               ' frequente: 4,30 + 0,50·4 + 0,30·1; quasi permanente: 4,30 + 0,30·(4 + 1)
+               Assert.Equal("6,60", FrmCA.MyTextQtSLEFreq.Testo)
+               Assert.Equal("5,80", FrmCA.MyTextQtSLEquasiP.Testo)
                FrmCA.TSsaveCA.Visible = False
                FrmCA.Close()
            End Sub)
