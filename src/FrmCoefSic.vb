@@ -408,9 +408,11 @@ Public Class FrmCoefSic
     Private WithEvents TxtVal As DataGridViewTextBoxEditingControl
 
     Private Sub DataGridView1_EditingControlShowing(sender As Object, e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles DataGridView1.EditingControlShowing
-        ' The key handler is attached only to the editing control of columns with index above 1.
-        If DataGridView1.CurrentCell.ColumnIndex > 1 Then
-            AddHandler CType(e.Control, DataGridViewTextBoxEditingControl).KeyPress, AddressOf TxtVal_KeyPress
+        ' The key handler is attached only to the editing control of columns with index above 0.
+        Dim TxtCella As DataGridViewTextBoxEditingControl = CType(e.Control, DataGridViewTextBoxEditingControl)
+        RemoveHandler TxtCella.KeyPress, AddressOf TxtVal_KeyPress
+        If DataGridView1.CurrentCell.ColumnIndex > 0 Then
+            AddHandler TxtCella.KeyPress, AddressOf TxtVal_KeyPress
         End If
     End Sub
 

@@ -183,9 +183,17 @@ Public Class CementoArmatoTests
                            Sub(d)
                                Dim c As FrmCoefSic = d
                                Assert.Equal("0,4", c.TxtWlimFreq.Text)
-                               c.TSsave.Visible = False
+                               ' il punto diventa virgola anche nella colonna x0i della griglia
+                               c.DataGridView1.CurrentCell = c.DataGridView1.Rows(0).Cells(1)
+                               c.DataGridView1.BeginEdit(True)
                                Dim tasto As New KeyPressEventArgs("."c)
-                               GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c.TxtWlimQuasiP, {tasto})
+                               Dim OnKeyPress As Reflection.MethodInfo = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                               OnKeyPress.Invoke(c.DataGridView1.EditingControl, {tasto})
+                               Assert.Equal(","c, tasto.KeyChar)
+                               c.DataGridView1.CancelEdit()
+                               c.TSsave.Visible = False
+                               tasto = New KeyPressEventArgs("."c)
+                               OnKeyPress.Invoke(c.TxtWlimQuasiP, {tasto})
                                Assert.Equal(","c, tasto.KeyChar)
                                Assert.True(c.TSsave.Visible)
                                c.TxtWlimFreq.Text = "0,2"
