@@ -226,17 +226,17 @@ Partial Public Class FrmMatCa
 
         Else
 
-            ' A non-numeric entry leaves the value at 0 here, so a blank minimum diameter never
-            ' triggers the min > max message.
+            ' A non-numeric minimum leaves the value at 0 here, so a blank minimum diameter never
+            ' triggers the min > max message. A blank maximum takes the default used on save.
             If IsNumeric(TextBox1.Text) Then att1 = CSng(TextBox1.Text)
-            If IsNumeric(TextBox2.Text) Then att2 = CSng(TextBox2.Text)
+            If IsNumeric(TextBox2.Text) Then att2 = CSng(TextBox2.Text) Else att2 = 32
             If att1 > att2 Then
                 MsgBox(ErrMsg & "Diametro Minimo > Diametro Massimo", MsgBoxStyle.Critical, "Salva Dati Materiali")
                 TabControl1.SelectTab(1)
                 TextBox1.Focus()
                 ok = False
             Else
-                If IsNumeric(TextBox3.Text) Then att1 = CSng(TextBox3.Text)
+                If IsNumeric(TextBox3.Text) Then att1 = CSng(TextBox3.Text) Else att1 = 1
                 ' TextBox4 holds the maximum bar count filled in by CalcolaNferMax, not a value
                 ' typed by the user.
                 If IsNumeric(TextBox4.Text) Then att2 = CSng(TextBox4.Text)
