@@ -21,7 +21,7 @@ Public Class FrmProfili
             If FrmAcc.SiglaProf <> "" Then
                 For Each riga In ProfiliDataGridView.Rows
                     ' Column 2 is bound to Sigla, and matching stops at the first equal code.
-                    If riga.Cells(2).Value.ToString.Equals(FrmAcc.SiglaProf) Then
+                    If Convert.ToString(riga.Cells(2).Value).Equals(FrmAcc.SiglaProf) Then
                         riga.Selected = True
                         ProfiliDataGridView.CurrentCell = riga.cells(0)
                         Exit Sub
@@ -41,12 +41,12 @@ Public Class FrmProfili
     Private Sub SelezionaProfilo()
         'Mi assicuro che l'indice sia Integer e che rientri nei limiti
         Dim I As Double = Val(BindingNavigatorPositionItem.Text) - 1
-        If I < 0 Or I > SezioniSimDataSet.Profili.Count Then
+        If I < 0 Or I > SezioniSimDataSet.Profili.Count - 1 Then
             Beep()
             Exit Sub
         End If
         If FrmChiamante = "FrmAcc" Then
-            RiempiTextFrmAcc(CInt(I))
+            RiempiTextFrmAcc(SezioniSimDataSet.Profili.Rows.IndexOf(CType(ProfiliBindingSource(CInt(I)), DataRowView).Row))
         End If
         Me.Close()
     End Sub

@@ -14,8 +14,12 @@ Public Class ProfiliTests
                            Sub(d)
                                Dim Frm As FrmProfili = d
                                Assert.Equal(42, Frm.ProfiliDataGridView.Rows.Count)
+                               ' la griglia ordinata per altezza decrescente non cambia il profilo scelto
+                               Frm.ProfiliDataGridView.Sort(Frm.ProfiliDataGridView.Columns(3), System.ComponentModel.ListSortDirection.Descending)
                                Frm.ProfiliBindingSource.Position = Frm.ProfiliBindingSource.Find("Sigla", "IPE 160")
                                Frm.Seleziona.PerformClick()
+                               ' la finestra dei profili è sempre la stessa: le prove seguenti la trovano non ordinata
+                               Frm.ProfiliBindingSource.RemoveSort()
                            End Sub)
                Assert.Equal("IPE 160", FrmAcc.SiglaProf)
                Assert.Equal(160.0F, FrmAcc.Hprof)
