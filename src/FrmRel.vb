@@ -140,9 +140,9 @@ Public Class FrmRel
         If CheckSezione.Enabled = True Then CheckSezione.Checked = CheckGeometria.Checked
         If CheckProspetto.Enabled = True Then CheckProspetto.Checked = CheckGeometria.Checked
         CheckCarichi.Checked = True
-        CheckSLU.Checked = True
+        If CheckSLU.Enabled = True Then CheckSLU.Checked = True
         If CheckSollecitaz.Enabled = True Then CheckSollecitaz.Checked = CheckSLU.Checked
-        CheckSLE.Checked = True
+        If CheckSLE.Enabled = True Then CheckSLE.Checked = True
         SelCheckAll = False
         SelezionaParagrafi()
     End Sub
