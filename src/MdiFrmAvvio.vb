@@ -71,6 +71,13 @@ Public Class MdiFrmAvvio
         StrAggiornamenti = Estrai_Valore("|Aggiornamenti=", StringaCompleta)
         StrAggiornamenti = Replace(StrAggiornamenti, "Â", "")
         StrAggiornamenti = Replace(StrAggiornamenti, "§", "Vers.ne")
+        If Err.Number <> 0 Then
+            If ClickControlla Then
+                StrMessaggio = "Risposta del Server non valida" & ControlChars.Lf & ControlChars.Lf & Err.Description & ControlChars.Lf & ControlChars.Lf & "Riprovare più tardi."
+                MsgBox(StrMessaggio, MsgBoxStyle.Critical, "Controlla gli Aggiornamenti")
+            End If
+            Exit Sub
+        End If
 
         If Major > Major1 Then
             flag = True
