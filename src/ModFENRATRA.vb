@@ -456,12 +456,12 @@ Module ModFENRATRA
 
 
     ''' <summary>
-    ''' Returns 0 when L &lt; DFer - 2c, 1 in the band up to DFer + 3c, and Int((L - c)/2/DFer) from
+    ''' Returns 0 when L &lt; DFer + 2c, 1 in the band up to DFer + 3c, and Int((L - c)/2/DFer) from
     ''' there on. E.g. DFer = 1.6, c = 3, L = 50: since 50 ≥ 10.6, the result is Int(47/3.2) =
     ''' Int(14.69) = 14.
     ''' </summary>
     Public Function NferMax(DFer As Single, L As Single, c As Single)
-        If L < DFer - 2 * c Then
+        If L < DFer + 2 * c Then
             Return 0
         ElseIf L >= DFer + 3 * c Then
             Return Int((L - c) / 2 / DFer)
@@ -591,7 +591,7 @@ Module ModFENRATRA
         yF = (p2.Y - p1.Y) / 30
         ' Hatching of the fixed support, made of 30 short diagonal strokes, each one thirtieth of
         ' the support height.
-        For y = yPic + 0.05 * Hdis To 0.3 * Hdis Step yF
+        For y = yPic + 0.05 * Hdis To yPic + 0.3 * Hdis Step yF
             p2.Y = p1.Y + yF
             AreaGraf.DrawLine(pen1, p1, p2)
             p1.Y = p2.Y
@@ -651,6 +651,7 @@ Module ModFENRATRA
             yF = 0.02 * Hdis
             sFont = "Carichi"
             AreaGraf.DrawString(sFont, Fnt, Brushes.Black, p1)
+            Fnt.Dispose()
             Fnt = New Font("Courier New", 8, FontStyle.Regular)
             p1.Y = yPic + 0.2 * Hdis - yF
             sFont = "G1  = " & FormatNumber(G1, 2) & " kN/m²"
@@ -678,6 +679,7 @@ Module ModFENRATRA
             p1.Y = yPic + 0.3 * Hdis + 15
             sFont = "q = " & FormatNumber(QSLU, 2) & " kN/ml"
             AreaGraf.DrawString(sFont, Fnt, Brushes.Black, p1)
+            Fnt.Dispose()
         End If
 
         If My.Settings.FrmDisplay_DisQuote Then
@@ -715,6 +717,7 @@ Module ModFENRATRA
             End If
             p1.X = p1.X + 0.3 * xF
             AreaGraf.DrawString(sFont, Fnt, Brushes.Blue, p1)
+            Fnt.Dispose()
         End If
         pen4.DashStyle = Drawing2D.DashStyle.Dash
         p1.X = xPic + 0.05 * Ldis
@@ -773,6 +776,7 @@ Module ModFENRATRA
             sFont = "Momento Flettente"
             AreaGraf.DrawString(sFont, Fnt, Brushes.Black, p1)
 
+            Fnt.Dispose()
             Fnt = New Font("Courier New", 8, FontStyle.Regular)
             p1.Y = p1.Y + 15
             sFont = "M(x) =  q/2·x² - q·L·x + q·L²/2 = "
@@ -787,6 +791,7 @@ Module ModFENRATRA
             p1.Y = p1.Y + 15
             sFont = "M(0) = q·L²/2 = " & FormatNumber(0.5 * QSLU * desti ^ 2, 2) & " kNm"
             AreaGraf.DrawString(sFont, Fnt, Brushes.Black, p1)
+            Fnt.Dispose()
         End If
 
         'Diagramma del taglio
@@ -817,10 +822,11 @@ Module ModFENRATRA
 
         If My.Settings.FrmDisplay_Legenda Then
             Fnt = New Font("Arial", 10, FontStyle.Underline Or FontStyle.Bold)
-            p1.X = 0.05 * Ldis + LD * lpasso + 10
+            p1.X = xPic + 0.05 * Ldis + LD * lpasso + 10
             p1.Y = yPic + 0.95 * Hdis - 50
             sFont = "Taglio"
             AreaGraf.DrawString(sFont, Fnt, Brushes.Black, p1)
+            Fnt.Dispose()
             Fnt = New Font("Courier New", 8, FontStyle.Regular)
             p1.Y = p1.Y + 15
             sFont = "T(x) =  q·x - q·L = " & FormatNumber(QSLU, 2) & "·x " & _
@@ -829,7 +835,17 @@ Module ModFENRATRA
             p1.Y = p1.Y + 15
             sFont = "T(0) = -q·L = " & FormatNumber(-QSLU * desti, 2) & " kN"
             AreaGraf.DrawString(sFont, Fnt, Brushes.Black, p1)
+            Fnt.Dispose()
         End If
+        pen1.Dispose()
+        pen3.Dispose()
+        pen4.Dispose()
+        pen6.Dispose()
+        AreaBrush1.Dispose()
+        AreaBrush2.Dispose()
+        AreaBrush3.Dispose()
+        AreaBrush4.Dispose()
+        AreaBrush5.Dispose()
     End Sub
 
     ''' <summary>
