@@ -106,7 +106,7 @@ Partial Public Class FrmBalcAcc
             End If
         End If
 
-        Dim SolidStretcha As New SolidBrush(My.Settings.FrmDisplay_ColoreCordolo)
+        Dim SolidCordolo As New SolidBrush(My.Settings.FrmDisplay_ColoreCordolo)
         Dim SolidTrave As New SolidBrush(My.Settings.FrmDisplay_ColoreTrave)
         Dim SolidTavelloni As New SolidBrush(My.Settings.FrmDisplay_ColoreTavelloni)
         Dim SolidClsRiemp As New SolidBrush(My.Settings.FrmDisplay_ColoreClsRiemp)
@@ -279,7 +279,7 @@ Partial Public Class FrmBalcAcc
             AreaGraf.DrawString(scrivi, font, Brushes.Blue, PtA)
         End If
         textureT.Dispose() : textureTav.Dispose() : textureClsR.Dispose() : textureMar.Dispose()
-        SolidStretcha.Dispose() : SolidTrave.Dispose() : SolidTavelloni.Dispose()
+        SolidCordolo.Dispose() : SolidTrave.Dispose() : SolidTavelloni.Dispose()
         SolidClsRiemp.Dispose() : SolidMarmo.Dispose() : SolidVuoto.Dispose()
     End Sub
     Public Sub DisegnaProfilo(xPin As Single, yPin As Single, AreaGraf As Graphics, BrushTrave As Brush)

@@ -45,11 +45,11 @@ Partial Public Class FrmBalcCA
         Dim Fnt As Font
         Dim stringa As String
 
-        Dim TelaroB As Single, TelaioH As Single
-        TelaroB = auxPic.Width : TelaioH = auxPic.Height
+        Dim TelaioB As Single, TelaioH As Single
+        TelaioB = auxPic.Width : TelaioH = auxPic.Height
 
         ' Clamps the box to the picture box so the percentage positions stay visible.
-        If Ldis > TelaroB Then Ldis = TelaroB
+        If Ldis > TelaioB Then Ldis = TelaioB
         If Hdis > TelaioH Then Hdis = TelaioH
 
         Dim BT As TextureBrush
