@@ -409,10 +409,9 @@ Public Class FrmCoefSic
 
     Private Sub DataGridView1_EditingControlShowing(sender As Object, e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles DataGridView1.EditingControlShowing
         ' The key handler is attached only to the editing control of columns with index above 0.
-        Dim TxtCella As DataGridViewTextBoxEditingControl = CType(e.Control, DataGridViewTextBoxEditingControl)
-        RemoveHandler TxtCella.KeyPress, AddressOf TxtVal_KeyPress
+        RemoveHandler e.Control.KeyPress, AddressOf TxtVal_KeyPress
         If DataGridView1.CurrentCell.ColumnIndex > 0 Then
-            AddHandler TxtCella.KeyPress, AddressOf TxtVal_KeyPress
+            AddHandler e.Control.KeyPress, AddressOf TxtVal_KeyPress
         End If
     End Sub
 
