@@ -66,7 +66,7 @@ Partial Public Class FrmBalcAcc
             tmp = (2 * TagY / VcRdY - 1) ^ 2
             ' The term rho·Av²/(4·tw) is taken off the modulus. spesAnima is in mm, so dividing by
             ' 1000 gives m.
-            McRdY = (Wx - tmp * AvAnima ^ 2 / 4 / spesAnima / 1000) * fy / GammaM
+            McRdY = (Wx - tmp * AvAnima ^ 2 / 4 / (spesAnima / 1000)) * fy / GammaM
             ' The reduced resistance is capped at the unreduced value.
             If McRdY > Wx * fy / GammaM Then McRdY = Wx * fy / GammaM
         End If

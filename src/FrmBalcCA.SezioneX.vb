@@ -350,18 +350,20 @@ Partial Public Class FrmBalcCA
         PTO2.X = PTO1.X + (bCord - Coprif) * ScalaDis
         PTO2.Y = yPic + 0.4 * Hdis + 0.5 * hCord * ScalaDis - Coprif * ScalaDis - 0.5 * coeffAFF * ScalaDis - PicRettH
         ' Distribution bars are dots of diameter Dstaffe (mm), spaced Pstaffe (mm) along the slab.
-        ' Pstaffe must be above zero, since the step is built from it. Example: bCord 1.2, Coprif
+        ' With Pstaffe at zero the step is too, so only the last bar is drawn. Example: bCord 1.2, Coprif
         ' 0.03, scale 300 gives a 351 px run and a 60 px step, so dots fall at 0, 60 … 300.
-        For PicRettX = PTO1.X To PTO2.X - 1 Step diamArma * ScalaDis
-            PicRettY = PTO1.Y
-            AreaGraf.FillEllipse(Brushes.Blue, PicRettX, PicRettY, PicRettL, PicRettH)
-            AreaGraf.DrawEllipse(PenR1, PicRettX, PicRettY, PicRettL, PicRettH)
-            If SolettaPiena Then
-                PicRettY = PTO2.Y
+        If diamArma > 0 Then
+            For PicRettX = PTO1.X To PTO2.X - 1 Step diamArma * ScalaDis
+                PicRettY = PTO1.Y
                 AreaGraf.FillEllipse(Brushes.Blue, PicRettX, PicRettY, PicRettL, PicRettH)
                 AreaGraf.DrawEllipse(PenR1, PicRettX, PicRettY, PicRettL, PicRettH)
-            End If
-        Next
+                If SolettaPiena Then
+                    PicRettY = PTO2.Y
+                    AreaGraf.FillEllipse(Brushes.Blue, PicRettX, PicRettY, PicRettL, PicRettH)
+                    AreaGraf.DrawEllipse(PenR1, PicRettX, PicRettY, PicRettL, PicRettH)
+                End If
+            Next
+        End If
         ' DISEGNA ULTIMA STAFFA
         PicRettX = PTO2.X - 1.5 * PicRettL
         PicRettY = PTO1.Y

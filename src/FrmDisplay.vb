@@ -99,6 +99,14 @@ Public Class FrmDisplay
         End If
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        ' Sizes are read only for the elements drawn; one that is empty or not a number stops
+        ' Applica before any setting changes.
+        If (CheckBox1.Checked And Not (IsNumeric(TxtBcordolo.Text) And IsNumeric(TxtHcordolo.Text))) Or
+           (CheckBox3.Checked And Not (IsNumeric(TxtLba.Text) And IsNumeric(TxtFba.Text))) Or
+           (CheckBox2.Checked And Not IsNumeric(TxtSpessoreMarmo.Text)) Then
+            MsgBox("Impossibile Procedere" & vbNewLine & vbNewLine & "Inserire le misure con formato numerico corretto", MsgBoxStyle.Critical, "Entity Display")
+            Exit Sub
+        End If
         ImpostaFrmDisplay("Salva")
         If FrmChiamante = "FrmAcc" Then
             FrmAcc.FrmBalcAccAttivo = True
@@ -265,9 +273,7 @@ Public Class FrmDisplay
                 End If
                 ' CSng parses with the current culture. The KeyPress handlers turn "." into ",",
                 ' matching the designer default "0,50", which gives 0.5 under a comma-decimal
-                ' culture. Empty or non-numeric text throws here, before My.Settings.Save, so
-                ' nothing reaches disk, although settings assigned earlier have already changed in
-                ' memory.
+                ' culture. Applica has already checked that the text is a number.
                 My.Settings.FrmDisplay_BaseCordolo = CSng(TxtBcordolo.Text)
                 My.Settings.FrmDisplay_AltezzaCordolo = CSng(TxtHcordolo.Text)
             End If
@@ -379,8 +385,7 @@ Public Class FrmDisplay
                         On Error GoTo 0
                     End If
                 End If
-                ' CInt stores the thickness as whole centimetres; the designer default is 4. Empty
-                ' text throws here, as with CSng above.
+                ' CInt stores the thickness as whole centimetres; the designer default is 4.
                 My.Settings.FrmDisplay_SpessoreMarmo = CInt(TxtSpessoreMarmo.Text)
             End If
             ' All assignments above stay in memory until this call writes the user settings.

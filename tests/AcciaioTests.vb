@@ -101,20 +101,24 @@ Public Class AcciaioTests
            End Sub)
     End Sub
 
+    'a 0,20 m con 25 m d'interasse il taglio passa metà di Vc,Rd e il momento resistente scende a (Wy - ρ·Av²/(4·tw))·fyk/γM
     <Theory>
-    <InlineData("IPE 160", "1,50", "[Momento  OK ]  [Taglio  OK ]", False)>
-    <InlineData("IPE 80", "1,50", "[Momento  OK ]  [Taglio  OK ]", True)>
-    <InlineData("IPE 80", "2,50", "[Momento  KO ]  [Taglio  OK ]", True)>
-    Public Sub VerificaConIlProfiloScelto(profilo As String, luce As String, esito As String, nonVerifica As Boolean)
+    <InlineData("IPE 160", "1,50", "50", 28.47, "[Momento  OK ]  [Taglio  OK ]", False)>
+    <InlineData("IPE 80", "1,50", "50", 5.24, "[Momento  OK ]  [Taglio  OK ]", True)>
+    <InlineData("IPE 80", "2,50", "50", 5.24, "[Momento  KO ]  [Taglio  OK ]", True)>
+    <InlineData("IPE 80", "0,20", "2500", 4.36, "[Momento  OK ]  [Taglio  OK ]", False)>
+    Public Sub VerificaConIlProfiloScelto(profilo As String, luce As String, interasse As String, McRd As Double, esito As String, nonVerifica As Boolean)
         UI(Sub()
                Avvia()
                ProgettoAcciaio(profilo, luce)
+               FrmAcc.MyText2.Testo = interasse
                CarichiConNeve()
                ConDialoghi(Sub() FrmAcc.TSverifica.PerformClick(), Premi(DialogResult.Yes))
                With FrmAcc
                    Assert.True(.DatiCalcAcc)
-                   Assert.Equal(.QtSLU * 0.5 * .Lprof ^ 2 / 2, .MeY, 3)
-                   Assert.Equal(.QtSLU * 0.5 * .Lprof, .TagY, 3)
+                   Assert.Equal(.QtSLU * CSng(interasse) / 100 * .Lprof ^ 2 / 2, .MeY, 3)
+                   Assert.Equal(.QtSLU * CSng(interasse) / 100 * .Lprof, .TagY, 3)
+                   Assert.Equal(McRd, .McRdY, 2)
                    Assert.Equal("[Verifica]: SLU " & esito, .TreeView1.Nodes("Verifica").Text)
                    Assert.Equal(nonVerifica, .RichTextVerifica.Text.Contains("NON VERIFICA"))
                    .TSsave.Visible = False

@@ -36,6 +36,11 @@ Public Class CementoArmatoTests
                    Assert.Equal("10f8", FrmCA.strAsSup)
                    Assert.Equal("1,50", FrmCA.MyText1.Testo)
                    Assert.Contains("503 (10ø8)", FrmCA.RichTextVerifica.Text)
+                   'senza il passo dei ripartitori (non ancora dato) il disegno della sezione finisce
+                   FrmCA.Pstaffe = 0
+                   Dim disegno As New Threading.Thread(Sub() FrmCA.DisegnaSezioneX(New PictureBox With {.Size = New Size(600, 400), .Image = New Bitmap(20, 20)}, 0, 0, 600, 200, Graphics.FromImage(New Bitmap(600, 400)))) With {.IsBackground = True}
+                   disegno.Start()
+                   Assert.True(disegno.Join(10000))
                    FrmCA.Close()
                End With
            End Sub)

@@ -106,6 +106,12 @@ Public Class StampaTests
                                                    Disp.ColorDialog1.Color = Color.Red
                                                    c.Close()
                                                End Sub)
+                                   'una misura vuota ferma Applica con il messaggio
+                                   Dim baseCordolo As String = Disp.TxtBcordolo.Text
+                                   Disp.TxtBcordolo.Text = ""
+                                   Assert.Contains("Inserire le misure con formato numerico corretto", ConDialoghi(Sub() Disp.Button1.PerformClick()).Single())
+                                   Assert.True(Disp.Button1.Visible)
+                                   Disp.TxtBcordolo.Text = baseCordolo
                                    Disp.Button1.PerformClick()
                                    Disp.Close()
                                End Sub)
